@@ -126,8 +126,8 @@ Module modMisc
     ''' </summary>
     Public Sub Sleep(ByVal Seconds As Single)
         Dim SngTime As Double
-        SngTime = Timer + Seconds
-        Do Until Timer >= SngTime
+        SngTime = DateAndTime.Timer + Seconds
+        Do Until DateAndTime.Timer >= SngTime
         Loop
     End Sub
     ''' <summary>
