@@ -136,7 +136,8 @@ Module RalroLorMain
         strBaseFloodDepthFilename = IO.Path.Combine(strTempFolder, "HydroFloodDepths")
         ImageDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         blnIsOnCytarexDomain = (UCase(Environ("userdomain")) = "CYTAREX")
-        LoadGageStations()
+        ' The tables are loaded once: a second load would append the small-stream records again.
+        If NumberGageStations = 0 Then LoadGageStations()
     End Sub
 
     ''' <summary>
