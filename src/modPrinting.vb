@@ -125,11 +125,15 @@ Public Module modPrinting
             GlobalPrintDocument.DefaultPageSettings.Landscape = GlobalPageSetup.Landscape
             GlobalPrintDocument.PrinterSettings.DefaultPageSettings.Landscape = GlobalPageSetup.Landscape
             GlobalPrintDialog.Document = GlobalPrintDocument
+            ' Mono's preview leaves its own print controller on the document, which would catch the
+            ' next print, so the one before it is put back.
+            Dim pcBeforePreview As PrintController = GlobalPrintDocument.PrintController
             Try
                 With GlobalPrintPreviewDialog
                     .Document = GlobalPrintDocument
                     .ShowDialog()
                 End With
+                GlobalPrintDocument.PrintController = pcBeforePreview
             Catch ex As Exception
                 MsgBox("The Printing Operation Failed")
                 Exit Sub
@@ -223,6 +227,29 @@ Public Module modPrinting
             End If
         Next
         Return dblTemp
+    End Function
+
+    ''' <summary>
+    ''' The 0-based index of the first character after the line: the start of the next line, or,
+    ''' after the last line, which has no next line (-1), the length of the text.
+    ''' </summary>
+    Private Function FirstCharIndexAfterLine(ByVal lngLine As Long) As Long
+        Dim lngIndex As Long = GlobalPrintingFromTextbox.GetFirstCharIndexFromLine(lngLine + 1)
+        Return IIf(lngIndex < 0, GlobalPrintingFromTextbox.TextLength, lngIndex)
+    End Function
+
+    ''' <summary>
+    ''' The printer's measurement graphics. Mono has none; there an image of 100 dots per inch
+    ''' measures in the same hundredths of an inch.
+    ''' </summary>
+    Private Function MeasurementGraphics() As Graphics
+        Try
+            Return GlobalPrintDocument.PrinterSettings.CreateMeasurementGraphics(True)
+        Catch ex As NotImplementedException
+            Dim bmpMeasure As New Bitmap(1, 1)
+            bmpMeasure.SetResolution(100, 100)
+            Return Graphics.FromImage(bmpMeasure)
+        End Try
     End Function
 
     Private Sub Swap(ByRef intValue1 As Integer, ByRef intValue2 As Integer)
@@ -622,7 +649,7 @@ Public Module modPrinting
                 ' CharsToPosition 24.
                 CharsFromPosition = PrintingAtCharIndex - 1
                 PrintingAtLineIndex = .GetLineFromCharIndex(CharsFromPosition)
-                CharsToPosition = .GetFirstCharIndexFromLine(PrintingAtLineIndex + 1) - 1
+                CharsToPosition = FirstCharIndexAfterLine(PrintingAtLineIndex) - 1
 
                 If GlobalPageSetup.PrintLineNumbers Then
                     strLineNumberFormat = Format(PrintingAtLineIndex + 1, PrintLineNumbersFormat)
@@ -840,11 +867,11 @@ Public Module modPrinting
                 Dim blnMorePages As Boolean = True
                 PrintingPage = 1
                 PrintingAtCharIndex = 1
-                PrintingToCharIndex = GlobalPrintingFromTextbox.TextLength
+                PrintingToCharIndex = GlobalPrintingFromTextbox.TextLength + 1
 
                 Do
                     TotalPageCount = PrintingPage
-                    PrintPage(GlobalPrintDocument.PrinterSettings.CreateMeasurementGraphics(True), False, blnMorePages)
+                    PrintPage(MeasurementGraphics(), False, blnMorePages)
                 Loop While blnMorePages
                 ' Update header and footer page counting, now that the last page number is known
 
@@ -866,8 +893,10 @@ Public Module modPrinting
         PrintingAtCharIndexInLine = 1
 
         With GlobalPrintingFromTextbox
+            ' Both indexes are 1-based and the end is exclusive, so the whole text ends one past
+            ' its length.
             PrintingAtCharIndex = 1
-            PrintingToCharIndex = .TextLength
+            PrintingToCharIndex = .TextLength + 1
 
             If PrintTextSelection Then
                 If PrintAll Then
@@ -882,7 +911,7 @@ Public Module modPrinting
                 ' selected line to the start of the line after the selection end, shifted to
                 ' 1-based.
                 PrintingAtCharIndex = .GetFirstCharIndexFromLine(StartPrintAtLine) + 1
-                PrintingToCharIndex = .GetFirstCharIndexFromLine(EndPrintAtLine + 1) + 1
+                PrintingToCharIndex = FirstCharIndexAfterLine(EndPrintAtLine) + 1
             End If
         End With
 
