@@ -45,4 +45,21 @@ Module TestHelpers
         tmrAnswer.Stop()
         Return strText
     End Function
+
+    ''' <summary>
+    ''' Raises a control's protected event method, as the window system would. No events are
+    ''' processed after it, so the real pointer of the display does not move over the form.
+    ''' </summary>
+    Public Sub RaiseEvent_(ByVal ctlTarget As Control, ByVal strMethod As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctlTarget, New Object() {e})
+    End Sub
+
+    Public Sub RaiseMouse(ByVal ctlTarget As Control, ByVal strMethod As String, ByVal dblX As Double, ByVal dblY As Double)
+        RaiseEvent_(ctlTarget, strMethod, New MouseEventArgs(MouseButtons.Left, 1, CInt(dblX), CInt(dblY), 0))
+    End Sub
+
+    Public Sub PointAtStation(ByVal frmGage As frmGageStations, ByVal dblDgnX As Double, ByVal dblDgnY As Double)
+        Dim ct As New clsCoordinateTransformation(frmGage)
+        RaiseMouse(frmGage, "OnMouseMove", ct.DgnToFormX(dblDgnX), ct.DgnToFormY(dblDgnY))
+    End Sub
 End Module
