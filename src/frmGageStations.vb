@@ -219,9 +219,10 @@ Public Class frmGageStations
         Dim ptLocation As Point
         ' The label's location is in form client coordinates. The menu needs screen coordinates.
         ptLocation = Me.PointToScreen(lblGageStation.Location)
-        lblGageStation.Visible = False
-
+        ' The menu opens before the label hides: under Mono the form at once gets a mouse move
+        ' from the pointer the label uncovers, which finds no station and disables the items.
         cmsGageStation.Show(ptLocation)
+        lblGageStation.Visible = False
     End Sub
 
     Private Sub cmsGageStation_Click(sender As System.Object, e As System.EventArgs) Handles cmsGageStation.Click

@@ -604,10 +604,9 @@ Partial Public Class frmLansatixHydroMain
         Dim FormImage As Bitmap
 
         FormImage = modMisc.GetFormImage(Me, True)
-        ' The clipboard holds the data after the call, so the bitmap can be disposed here.
+        ' The clipboard may keep the bitmap itself rather than a copy (Mono does), so it is not
+        ' disposed here.
         My.Computer.Clipboard.SetImage(FormImage)
-
-        FormImage.Dispose()
     End Sub
 
 #End Region

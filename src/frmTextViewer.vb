@@ -175,7 +175,9 @@ Public Class frmTextViewer
 
     End Sub
 
-    Private Sub frmTextViewer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmTextViewer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Shown
+        ' Also once shown: under Mono the strips read as hidden until the form is, so the sizes
+        ' taken during Load leave no room for them.
         ResizeForm()
     End Sub
 

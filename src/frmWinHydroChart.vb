@@ -365,7 +365,9 @@ Public Class frmWinHydroChart
                 .SaveImage(MS, Imaging.ImageFormat.Bmp)
                 B = New Bitmap(MS)
                 Clipboard.Clear()
-                Clipboard.SetDataObject(B)
+                ' SetImage offers the bitmap as an image everywhere; Mono files a plain data object
+                ' under its type name only.
+                Clipboard.SetImage(B)
             End With
             MsgBox("Chart Copied to Clipboard")
         Catch ex As Exception

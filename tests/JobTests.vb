@@ -52,7 +52,11 @@ Public Class JobTests
         Assert.Contains("6.13", strReport)
         Assert.Contains("13.79", strReport)
         Assert.Matches("2-Year\s+0\.933\s+4\.060\s+12\.79", strReport)
-        Assert.Equal(6, OpenForm(Of frmWinHydroChart)().MyChart.Series.Count)
+        Dim frmChart As frmWinHydroChart = OpenForm(Of frmWinHydroChart)()
+        Assert.Equal(6, frmChart.MyChart.Series.Count)
+        ' The intensities keep their fixed 0 to 60 minute axis.
+        Assert.Equal(0, frmChart.MyChart.ChartAreas(0).AxisX.Minimum)
+        Assert.Equal(60, frmChart.MyChart.ChartAreas(0).AxisX.Maximum)
     End Sub
 
     <Fact>
@@ -164,5 +168,124 @@ Public Class JobTests
         frmMain.btnFloodDepthAreaMap.PerformClick()
         Dim strTitles() As String = Application.OpenForms.OfType(Of frmAreaMap)().Select(Function(f) f.Text).ToArray()
         Assert.Equal({"North-South Fall Line", "USGS Flood Regions", "Flood Depth Areas"}, strTitles)
+    End Sub
+
+    <Fact>
+    Public Sub TextViewerEditsTheTextAndChangesItsFontAndBars()
+        StartMainForm()
+        Dim frmViewer As New frmTextViewer
+        frmViewer.Show()
+        Application.DoEvents()
+        Dim rtb As RichTextBox = frmViewer.rtbTextViewer
+        rtb.Text = "alpha beta"
+        ' Each command as the Edit menu offers it, which it enables when it opens.
+        Dim Edit = Sub(mnuItem As ToolStripMenuItem)
+                       frmViewer.tsmiEdit.PerformClick()
+                       mnuItem.PerformClick()
+                       frmViewer.tsmiEdit.HideDropDown()
+                   End Sub
+        rtb.Select(0, 6)
+        Edit(frmViewer.tsmiEditCut)
+        Assert.Equal("beta", rtb.Text)
+        rtb.Select(rtb.TextLength, 0)
+        ' Paste is offered once the viewer's timer has seen text on the clipboard.
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmViewer.ViewerTimer, {EventArgs.Empty})
+        Edit(frmViewer.tsmiEditPaste)
+        Assert.Equal("betaalpha ", rtb.Text)
+        Edit(frmViewer.tsmiEditUndo)
+        Assert.NotEqual("betaalpha ", rtb.Text)
+        Edit(frmViewer.tsmiEditRedo)
+        Assert.Equal("betaalpha ", rtb.Text)
+        Edit(frmViewer.tsmiEditSelectAll)
+        Edit(frmViewer.tsmiEditDelete)
+        Assert.Equal("", rtb.Text)
+
+        Dim sngSize As Single = rtb.Font.SizeInPoints
+        frmViewer.tsbIncreaseFontSize.PerformClick()
+        Assert.Equal(sngSize + 1, rtb.Font.SizeInPoints, 1)
+        ' The text sits below the menu and tool bars, and takes the tool bar's room when it hides.
+        Assert.Equal(frmViewer.ViewerToolStrip.Bottom, rtb.Top)
+        frmViewer.tsmiViewToolBar.PerformClick()
+        Assert.Equal(frmViewer.ViewerMenuStrip.Bottom, rtb.Top)
+    End Sub
+
+    <Fact>
+    Public Sub ChartWindowShowsItsSeriesCopiesSavesAndPrintsThem()
+        StartMainForm()
+        strHeading = "Chart heading"
+        Dim frmChart As New frmWinHydroChart
+        frmChart.InitForHydrographs()
+        frmChart.AddSeries("2-Year", "2-Year", 3, {0, 1, 2}, {0, 37, 0})
+        frmChart.Show()
+        ' Ten steps of 0.2 cover the 2 hours, eight of 5 the 37 cfs.
+        With frmChart.MyChart.ChartAreas(0)
+            Assert.Equal(2, .AxisX.Maximum, 6)
+            Assert.Equal(0.2, .AxisX.MajorGrid.Interval, 6)
+            Assert.Equal(40, .AxisY.Maximum, 6)
+            Assert.Equal(5, .AxisY.MajorGrid.Interval, 6)
+        End With
+        Assert.Equal("Chart heading", frmChart.MyChart.Titles("Heading").Text)
+
+        Dim strImage As String = IO.Path.GetTempFileName() & ".png"
+        frmChart.MyChart.SaveImage(strImage, Imaging.ImageFormat.Png)
+        Using bmpSaved As New Bitmap(strImage)
+            ' The first series is drawn in blue.
+            Assert.True(Enumerable.Range(0, bmpSaved.Width).Any(Function(x) Enumerable.Range(0, bmpSaved.Height).Any(Function(y) bmpSaved.GetPixel(x, y).ToArgb() = Color.Blue.ToArgb())))
+        End Using
+
+        Assert.NotEqual("", AnswerMessageBox(Sub() frmChart.CopyChartToClipboard()))
+        Assert.True(Clipboard.ContainsImage())
+        Dim pcPages As New Printing.PreviewPrintController
+        frmChart.MyPrintDocument.PrintController = pcPages
+        frmChart.MyPrintDocument.Print()
+        Assert.Single(pcPages.GetPreviewPageInfo())
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowMenuCopiesAndPrintsTheForm()
+        Dim frmMain As frmLansatixHydroMain = StartMainForm()
+        Clipboard.Clear()
+        frmMain.mnuCopyToClipboard.PerformClick()
+        Assert.True(Clipboard.ContainsImage())
+        Dim pcPages As New Printing.PreviewPrintController
+        frmMain.PrintMainFormDocument.PrintController = pcPages
+        frmMain.PrintMainFormDocument.Print()
+        Assert.Single(pcPages.GetPreviewPageInfo())
+    End Sub
+
+    <Fact>
+    Public Sub SiteAndRegionRulesOfTheMainWindow()
+        Dim frmMain As frmLansatixHydroMain = StartMainForm()
+        With frmMain
+            .tcMethod.SelectedIndex = 1
+            ' Small streams force a rural site; an urban site then resets the region.
+            .SiteLocation.SelectedItemIndex = 1
+            .UsgsHydrologicArea.SelectedItemIndex = RURALSMALLSTREAM_INDEX
+            Assert.Equal(0, .SiteLocation.SelectedItemIndex)
+            Assert.Equal("Drainage Areas < 15 Sq. Miles", .lblUsgsHydrologicAreaLimits.Text)
+            .SiteLocation.SelectedItemIndex = 1
+            Assert.Equal(0, .UsgsHydrologicArea.SelectedItemIndex)
+            Assert.Equal("0.31 < Drainage Area < 83.50", .lblUsgsHydrologicAreaLimits.Text)
+            Assert.Equal("0.16 < Drainage Area < 83.50", .lblFdDrainageAreaLimits.Text)
+            Assert.True(.txtPercentImperviousness.Visible)
+
+            ' The gage items show only with weighted discharges, the 1.5-year not for small streams.
+            .USGSUseWeightedDischarges = False
+            Assert.False(.txtUsgsGageDrainageArea.Visible)
+            .SiteLocation.SelectedItemIndex = 0
+            .USGSUseWeightedDischarges = True
+            Assert.True(.txtUsgsGageDrainageArea.Visible And .btnGageStations.Visible And .txtUsgsGageDischarge1_5Year.Visible)
+            .UsgsHydrologicArea.SelectedItemIndex = RURALSMALLSTREAM_INDEX
+            Assert.False(.txtUsgsGageDischarge1_5Year.Visible)
+
+            ' The custom Tc factor box shows only for type 5; the others set their factor.
+            .tcMethod.SelectedIndex = 0
+            .RmTcFactorType.SelectedItemIndex = 4
+            Assert.True(.txtRmTcFactor.Visible)
+            .RmTcFactorType.SelectedItemIndex = 2
+            Assert.False(.txtRmTcFactor.Visible)
+            Assert.Equal(0.4, .RmTcFactor.Value)
+            .USGSUseWeightedDischarges = False
+        End With
     End Sub
 End Class

@@ -15,6 +15,8 @@ Module TestHelpers
     ''' </summary>
     Public Sub CloseAllForms()
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            ' An edited text would ask whether to save it.
+            If TypeOf frmOpen Is frmTextViewer Then CType(frmOpen, frmTextViewer).rtbTextViewer.Modified = False
             frmOpen.Close()
         Next
         Application.DoEvents()

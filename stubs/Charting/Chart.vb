@@ -97,6 +97,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If Not Double.IsNaN(MajorGrid.Interval) Then zgAxis.Scale.MajorStep = MajorGrid.Interval
             If Not Double.IsNaN(LabelStyle.Interval) Then zgAxis.Scale.MajorStep = LabelStyle.Interval
             If LabelStyle.Format <> "" Then zgAxis.Scale.Format = LabelStyle.Format
+            zgAxis.Scale.MagAuto = False
             zgAxis.MajorGrid.IsVisible = MajorGrid.Enabled
             zgAxis.MajorGrid.PenWidth = MajorGrid.LineWidth
             zgAxis.MinorGrid.IsVisible = MinorGrid.Enabled
