@@ -10,7 +10,7 @@ Module modStrings
     Public Function DoubleToPrintString(ByVal dblValue As Double, Optional ByVal strPrintFormat As String = "0.000", Optional ByVal intPrintLength As Integer = 0, Optional ByVal intJustification As Integer = 1) As String
         Dim strTempValue As String, strPrefix As String, strPostfix As String
         Dim intDif As Integer
-        Dim strNewFormat As String, strFormatString As String
+        Dim strNewFormat As String
         strTempValue = Format(dblValue, strPrintFormat)
         If intPrintLength <= 0 Then Return strTempValue
         If strTempValue.Length > intPrintLength Then
@@ -19,8 +19,9 @@ Module modStrings
                 ' Example: length 10 gives intDif 2 and the format "#0.00E+000".
                 intDif = intPrintLength - 8
                 strNewFormat = "#0." & IIf(intDif = 0, "", StrDup(intDif, "0")) & "E+000"
-                strFormatString = StrDup(intPrintLength, "@")
-                strTempValue = Format(Format(dblValue, strNewFormat), strFormatString)
+                ' The justification below pads it; a format of "@" placeholders would not, since
+                ' Format gives them back as literal text.
+                strTempValue = Format(dblValue, strNewFormat)
             Else
                 Return strTempValue   ' Can't convert to silentific notation
             End If
