@@ -37,6 +37,9 @@
     Me.lblIntensity.Size = New System.Drawing.Size(41, 15)
     Me.lblIntensity.TabIndex = 1
     Me.lblIntensity.Text = "Label1"
+    ' Mono's TextRenderer leaves a moved label's changing text blank (and cuts a line); GDI+
+    ' draws it.
+    Me.lblIntensity.UseCompatibleTextRendering = True
     Me.lblIntensity.Visible = False
     '
     'lblCoordinates

@@ -54,6 +54,9 @@
     Me.lblPrecipitation.Size = New System.Drawing.Size(41, 15)
     Me.lblPrecipitation.TabIndex = 1
     Me.lblPrecipitation.Text = "Label1"
+    ' Mono's TextRenderer leaves a moved label's changing text blank (and cuts a line); GDI+
+    ' draws it.
+    Me.lblPrecipitation.UseCompatibleTextRendering = True
     Me.lblPrecipitation.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     Me.lblPrecipitation.Visible = False
     '
