@@ -30,12 +30,13 @@ Public Class frmPageSetup
         ' Tag "1" means OK and "0" means Cancel. Closing the form any other way leaves Tag as it
         ' was, so the caller should set Tag before showing the form.
         Me.Tag = "1"
-        Me.Hide()
+        ' Close ends the dialog as Hide does, and under Mono also enables the forms it disabled.
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Tag = "0"
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Margin_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMarginTop.GotFocus, txtMarginRight.GotFocus, txtMarginBottom.GotFocus, txtMarginLeft.GotFocus

@@ -57,7 +57,7 @@ Public Class PrintingTests
 
     <Fact>
     Public Sub PageSetupIsKeptBetweenRuns()
-        Dim dblMargin As Double = GlobalPageSetup.MarginLeft
+        Dim dblMargin As Double = GlobalPageSetup.MarginLeft, blnHeader As Boolean = GlobalPageSetup.HeaderInclude, strCenter As String = GlobalPageSetup.HeaderTextCenter
         GlobalPageSetup.MarginLeft = 0.75
         GlobalPageSetup.HeaderInclude = True
         GlobalPageSetup.HeaderTextCenter = "Page &p of &P"
@@ -68,7 +68,8 @@ Public Class PrintingTests
         Assert.Equal("Page &p of &P", GlobalPageSetup.HeaderTextCenter)
         Assert.Equal(1, PrintedPages("One page"))
         GlobalPageSetup.MarginLeft = dblMargin
-        GlobalPageSetup.HeaderInclude = False
+        GlobalPageSetup.HeaderInclude = blnHeader
+        GlobalPageSetup.HeaderTextCenter = strCenter
         GlobalPageSetup.SavePageSetupSettings()
     End Sub
 
