@@ -161,13 +161,6 @@ Module RalroLorMain
         Return Application.ProductName & " - " & strTitle & LF2 & ProjectHeading() & LF2
     End Function
 
-    ''' <summary>
-    ''' Raises x to y, the one power law that every table here follows.
-    ''' </summary>
-    Private Function Power(ByVal dblX As Double, ByVal dblY As Double) As Double
-        Return Math.Pow(dblX, dblY)
-    End Function
-
 #Region "Rational Method"
 
     Public Function ComputeRationalDischarges() As Boolean
@@ -205,7 +198,7 @@ Module RalroLorMain
             Next
 
             ' Kirpich nomograph, then the factor picked on the tab.
-            dblTc = 0.0078 * Power(dblLength, 0.77) * Power(dblLength / dblHeight, 0.385)
+            dblTc = 0.0078 * Math.Pow(dblLength, 0.77) * Math.Pow(dblLength / dblHeight, 0.385)
             dblTcUsed = dblTc * .RmTcFactor.Value
             dblDuration = Math.Min(Math.Max(dblTcUsed, dblDurations(0)), dblDurations(4))
 
@@ -263,12 +256,12 @@ Module RalroLorMain
 
         If fHydroMain.IsUrbanSite() Then
             If intPeriod = 0 Then Return 0
-            Return dblUrbanA(intPeriod - 1) * Power(dblArea, dblUrbanB(intPeriod - 1)) * Power(fHydroMain.PercentImperviousness.Value, dblUrbanC(intPeriod - 1))
+            Return dblUrbanA(intPeriod - 1) * Math.Pow(dblArea, dblUrbanB(intPeriod - 1)) * Math.Pow(fHydroMain.PercentImperviousness.Value, dblUrbanC(intPeriod - 1))
         ElseIf intRegion = RURALSMALLSTREAM_INDEX Then
             If intPeriod = 0 Then Return 0
-            Return dblSmallStreamA(intPeriod - 1) * Power(dblArea, dblSmallStreamB(intPeriod - 1))
+            Return dblSmallStreamA(intPeriod - 1) * Math.Pow(dblArea, dblSmallStreamB(intPeriod - 1))
         End If
-        Return dblRuralRegionA(intRegion, intPeriod) * Power(dblArea, dblRuralRegionB(intRegion, intPeriod))
+        Return dblRuralRegionA(intRegion, intPeriod) * Math.Pow(dblArea, dblRuralRegionB(intRegion, intPeriod))
     End Function
 
     ''' <summary>
@@ -281,9 +274,9 @@ Module RalroLorMain
         Dim dblLagTime As Double
         Dim i As Integer
 
-        dblLagTime = dblLagTimeCoefficients(intRow, 0) * Power(dblArea, dblLagTimeCoefficients(intRow, 1)) * Power(dblSlope, dblLagTimeCoefficients(intRow, 2))
+        dblLagTime = dblLagTimeCoefficients(intRow, 0) * Math.Pow(dblArea, dblLagTimeCoefficients(intRow, 1)) * Math.Pow(dblSlope, dblLagTimeCoefficients(intRow, 2))
         If intSiteIndex = URBAN_SITE_INDEX Then
-            dblLagTime *= Power(dblImpervious, dblLagTimeCoefficients(intRow, 3))
+            dblLagTime *= Math.Pow(dblImpervious, dblLagTimeCoefficients(intRow, 3))
         End If
         ReDim dblTime(dblHydrographTimeRatio.Length - 1)
         For i = 0 To dblTime.Length - 1
@@ -436,9 +429,9 @@ Module RalroLorMain
 
             For i = 0 To intFloodDepthYears.Length - 1
                 If blnUrban Then
-                    dblDepth = dblUrbanFloodDepthA(i) * Power(dblArea, dblUrbanFloodDepthB(i)) * Power(dblImpervious, dblUrbanFloodDepthC(i))
+                    dblDepth = dblUrbanFloodDepthA(i) * Math.Pow(dblArea, dblUrbanFloodDepthB(i)) * Math.Pow(dblImpervious, dblUrbanFloodDepthC(i))
                 Else
-                    dblDepth = dblFloodDepthA(intArea, i) * Power(dblArea, dblFloodDepthB(i))
+                    dblDepth = dblFloodDepthA(intArea, i) * Math.Pow(dblArea, dblFloodDepthB(i))
                 End If
                 txtDepths(i).Text = Format(dblDepth, "0.0")
                 sb.Append(DoubleToPrintString(intFloodDepthYears(i), "0", 8) & "-Year" & DoubleToPrintString(dblDepth, "0.0", 19) & LF)

@@ -14,24 +14,9 @@ Public Class ComputeRuleTests
         Return IO.File.ReadAllText(TempFilePath)
     End Function
 
-    Private Sub SetRationalInputs()
-        With frmMain
-            .RmDrainageArea.Value = 9
-            .RmChannelLength.Value = 1080
-            .RmElevationDifference.Value = 38
-            .RmRunoffCoefficient.Value = 0.35
-            .Rm2Year5Minute.Value = 0.554
-            .Rm2Year15Minute.Value = 0.975
-            .Rm2Year60Minute.Value = 1.684
-            .Rm100Year5Minute.Value = 0.822
-            .Rm100Year15Minute.Value = 1.772
-            .Rm100Year60Minute.Value = 3.471
-        End With
-    End Sub
-
     <Fact>
     Public Sub TcFactorTypesAndTheShortestDuration()
-        SetRationalInputs()
+        SetRationalInputs(frmMain)
         frmMain.RmTcFactorType.SelectedItemIndex = 0
         Assert.True(ComputeRationalDischarges())
         Assert.Matches("Tc, Modified \(Min\)\s+6\.13", Report())
@@ -43,7 +28,7 @@ Public Class ComputeRuleTests
 
     <Fact>
     Public Sub ZeroRainfallDepthWritesNoReport()
-        SetRationalInputs()
+        SetRationalInputs(frmMain)
         frmMain.Rm100Year60Minute.Value = 0
         intNumberDischargeFilesCreated = 900
         Assert.NotEqual("", AnswerMessageBox(Sub() frmMain.btnRmCalculate.PerformClick()))

@@ -31,17 +31,8 @@ Public Class JobTests
     <Fact>
     Public Sub RationalMethodGivesReportAndIntensityChart()
         Dim frmMain As frmLansatixHydroMain = StartMainForm()
+        SetRationalInputs(frmMain)
         With frmMain
-            .RmDrainageArea.Value = 9
-            .RmChannelLength.Value = 1080
-            .RmElevationDifference.Value = 38
-            .RmRunoffCoefficient.Value = 0.35
-            .Rm2Year5Minute.Value = 0.554
-            .Rm2Year15Minute.Value = 0.975
-            .Rm2Year60Minute.Value = 1.684
-            .Rm100Year5Minute.Value = 0.822
-            .Rm100Year15Minute.Value = 1.772
-            .Rm100Year60Minute.Value = 3.471
             .RmTcFactorType.SelectedItemIndex = 4
             .RmTcFactor.Value = 2.25
             .btnRmCalculate.PerformClick()

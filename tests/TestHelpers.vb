@@ -64,4 +64,22 @@ Module TestHelpers
         Dim ct As New clsCoordinateTransformation(frmGage)
         RaiseMouse(frmGage, "OnMouseMove", ct.DgnToFormX(dblDgnX), ct.DgnToFormY(dblDgnY))
     End Sub
+
+    ''' <summary>
+    ''' The program's own sample inputs of the rational method (its TESTUSER block).
+    ''' </summary>
+    Public Sub SetRationalInputs(ByVal frmMain As frmLansatixHydroMain)
+        With frmMain
+            .RmDrainageArea.Value = 9
+            .RmChannelLength.Value = 1080
+            .RmElevationDifference.Value = 38
+            .RmRunoffCoefficient.Value = 0.35
+            .Rm2Year5Minute.Value = 0.554
+            .Rm2Year15Minute.Value = 0.975
+            .Rm2Year60Minute.Value = 1.684
+            .Rm100Year5Minute.Value = 0.822
+            .Rm100Year15Minute.Value = 1.772
+            .Rm100Year60Minute.Value = 3.471
+        End With
+    End Sub
 End Module
