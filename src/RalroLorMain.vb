@@ -168,7 +168,7 @@ Module RalroLorMain
         Dim intYears() As Integer = {2, 5, 10, 25, 50, 100}
         ' HYDRO-35 weights (2-year, 100-year) for each return period above.
         Dim dblWeights(,) As Double = {{1, 0}, {0.674, 0.278}, {0.496, 0.449}, {0.293, 0.669}, {0.146, 0.835}, {0, 1}}
-        Dim dblP2(4) As Double, dblP100(4) As Double, dblDepth(4) As Double, dblIntensity(4) As Double
+        Dim dblP2() As Double, dblP100() As Double, dblDepth(4) As Double, dblIntensity(4) As Double
         Dim dblTc As Double, dblTcUsed As Double, dblDuration As Double, dblDepthAtTc As Double, dblI As Double, dblQ As Double
         Dim dblArea As Double, dblRunoff As Double, dblLength As Double, dblHeight As Double
         Dim intYear As Integer, intD As Integer
