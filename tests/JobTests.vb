@@ -226,10 +226,7 @@ Public Class JobTests
 
         Assert.NotEqual("", AnswerMessageBox(Sub() frmChart.CopyChartToClipboard()))
         Assert.True(Clipboard.ContainsImage())
-        Dim pcPages As New Printing.PreviewPrintController
-        frmChart.MyPrintDocument.PrintController = pcPages
-        frmChart.MyPrintDocument.Print()
-        Assert.Single(pcPages.GetPreviewPageInfo())
+        Assert.Equal(1, PagesPrinted(frmChart.MyPrintDocument))
     End Sub
 
     <Fact>
@@ -238,10 +235,7 @@ Public Class JobTests
         Clipboard.Clear()
         frmMain.mnuCopyToClipboard.PerformClick()
         Assert.True(Clipboard.ContainsImage())
-        Dim pcPages As New Printing.PreviewPrintController
-        frmMain.PrintMainFormDocument.PrintController = pcPages
-        frmMain.PrintMainFormDocument.Print()
-        Assert.Single(pcPages.GetPreviewPageInfo())
+        Assert.Equal(1, PagesPrinted(frmMain.PrintMainFormDocument))
     End Sub
 
     <Fact>

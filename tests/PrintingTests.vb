@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' The text viewer's printing through modPrinting, as its Print starts it, to a print controller
 ''' that keeps the pages; its page setup; its files.
@@ -23,12 +21,9 @@ Public Class PrintingTests
     ''' Prints the viewer's text as its Print does once the dialog is answered; returns the pages.
     ''' </summary>
     Private Function PrintedPages(ByVal strText As String) As Integer
-        Dim pcPages As New PreviewPrintController
         frmViewer.rtbTextViewer.Text = strText
         GlobalPrintingFromTextbox = frmViewer.rtbTextViewer
-        GlobalPrintDocument.PrintController = pcPages
-        GlobalPrintDocument.Print()
-        Return pcPages.GetPreviewPageInfo().Length
+        Return PagesPrinted(GlobalPrintDocument)
     End Function
 
     <Fact>

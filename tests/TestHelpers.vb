@@ -82,4 +82,15 @@ Module TestHelpers
             .Rm100Year60Minute.Value = 3.471
         End With
     End Sub
+
+    ''' <summary>
+    ''' Prints the document, as its dialog's OK would, to a print controller that keeps the pages;
+    ''' returns how many there were.
+    ''' </summary>
+    Public Function PagesPrinted(ByVal docPrint As Printing.PrintDocument) As Integer
+        Dim pcPages As New Printing.PreviewPrintController
+        docPrint.PrintController = pcPages
+        docPrint.Print()
+        Return pcPages.GetPreviewPageInfo().Length
+    End Function
 End Module

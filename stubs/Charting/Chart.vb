@@ -2,11 +2,6 @@
 ' Mono assembly is empty. It holds only the members that frmWinHydroChart and its designer use, and
 ' hands the drawing on to ZedGraph: titles, axes, series and legend become a ZedGraph pane, drawn
 ' on screen and into SaveImage's image.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Imaging
-Imports ZedGraph
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 
