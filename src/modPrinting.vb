@@ -126,8 +126,10 @@ Public Module modPrinting
             GlobalPrintDocument.PrinterSettings.DefaultPageSettings.Landscape = GlobalPageSetup.Landscape
             GlobalPrintDialog.Document = GlobalPrintDocument
             ' Mono's preview leaves its own print controller on the document, which would catch the
-            ' next print, so the one before it is put back.
+            ' next print, so the one before it is put back. It reuses the printer's controller that
+            ' Mono's print dialog leaves there, so it is given a plain one.
             Dim pcBeforePreview As PrintController = GlobalPrintDocument.PrintController
+            GlobalPrintDocument.PrintController = New StandardPrintController
             Try
                 With GlobalPrintPreviewDialog
                     .Document = GlobalPrintDocument
@@ -364,7 +366,9 @@ Public Module modPrinting
         Dim PrintingPageTotal As Integer = 0
         Dim TextSize As New SizeF
 
-        TextHeight = PrinterHeaderFont.GetHeight(UseGraphics)
+        ' Line heights are taken at 100 dots per inch, in the hundredths of an inch of the layout,
+        ' whatever unit the graphics use.
+        TextHeight = PrinterHeaderFont.GetHeight(100)
         PrintingPageTotal = 0
         ' This is set before the HeaderInclude exit, so the body still has a start position when
         ' no header is printed.
@@ -452,7 +456,7 @@ Public Module modPrinting
         Dim PrintingPageTotal As Integer = 0
         Dim TextSize As New SizeF
 
-        TextHeight = PrinterFooterFont.GetHeight(UseGraphics)
+        TextHeight = PrinterFooterFont.GetHeight(100)
         PrintingPageTotal = 0
         ' Without a footer, the body may run to a quarter line above the bottom margin.
         yPositionAboveFooter = PageBottomMargin - (TextHeight / 4)
@@ -538,7 +542,7 @@ Public Module modPrinting
     ''' advances by one on every exit.
     ''' </summary>
     Private Sub PrintPage(ByVal UseGraphics As Drawing.Graphics, ByVal blnPrintPage As Boolean, ByRef blnHasMorePages As Boolean)
-        TextHeight = PrinterMainBodyFont.GetHeight(UseGraphics)
+        TextHeight = PrinterMainBodyFont.GetHeight(100)
         blnHasMorePages = True
 
         xPos = PageLeftMargin
@@ -745,6 +749,14 @@ Public Module modPrinting
         ' before the margins, fonts and header texts are set up.
         If Paginating Then Exit Sub
 
+        ' Mono's printer graphics place shapes in hundredths of an inch but text in points. In
+        ' points scaled by 0.72 both land in hundredths of an inch, as the layout is worked out.
+        ' The pages share one graphics there, so the scale is set, not added.
+        If Not UsingPrintPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
+        End If
+
         If PrintPageRange Then
             ' Page breaks depend on layout, so pages before the range are laid out without drawing
             ' until PrintingPage reaches the first wanted page.
@@ -904,12 +916,14 @@ Public Module modPrinting
                     EndPrintAtLine = .GetLineFromCharIndex(.TextLength)
                 Else
                     StartPrintAtLine = .GetLineFromCharIndex(.SelectionStart)
-                    EndPrintAtLine = .GetLineFromCharIndex(.SelectionStart + .SelectionLength)
+                    ' The length of the selected text is taken, as Mono's SelectionLength
+                    ' overcounts line breaks of CR LF.
+                    EndPrintAtLine = .GetLineFromCharIndex(.SelectionStart + Len(.SelectedText) - 1)
                 End If
 
                 ' Selection printing widens to whole lines. It runs from the start of the first
-                ' selected line to the start of the line after the selection end, shifted to
-                ' 1-based.
+                ' selected line to the start of the line after the last selected character,
+                ' shifted to 1-based.
                 PrintingAtCharIndex = .GetFirstCharIndexFromLine(StartPrintAtLine) + 1
                 PrintingToCharIndex = FirstCharIndexAfterLine(EndPrintAtLine) + 1
             End If

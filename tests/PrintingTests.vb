@@ -26,6 +26,86 @@ Public Class PrintingTests
         Return PagesPrinted(GlobalPrintDocument)
     End Function
 
+    ''' <summary>
+    ''' Runs the print or preview; returns the PDFs that the CUPS PDF printer wrote for it.
+    ''' </summary>
+    Private Function PrintedPdfs(ByVal actPrint As Action) As String()
+        Dim strFolder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        IO.Directory.CreateDirectory(strFolder)
+        Dim strBefore() As String = IO.Directory.GetFiles(strFolder)
+        actPrint()
+        ' The printer has written its files once its queue is empty.
+        Do While RunCommand("lpstat", "-o") <> ""
+            Threading.Thread.Sleep(200)
+        Loop
+        Return IO.Directory.GetFiles(strFolder).Except(strBefore).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The PDF's text, read with pdftotext and these options; pages end in form feeds.
+    ''' </summary>
+    Private Function PdfText(ByVal strPdf As String, ByVal strOptions As String) As String
+        Return RunCommand("pdftotext", strOptions & " """ & strPdf & """ -")
+    End Function
+
+    Private Function RunCommand(ByVal strCommand As String, ByVal strArguments As String) As String
+        Using prcRun As Process = Process.Start(New ProcessStartInfo(strCommand, strArguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return prcRun.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+    Private Function PrintedLineNumbers(ByVal strText As String) As Integer()
+        Return Regex.Matches(strText, "Line (\d{3})").Cast(Of Match)().Select(Function(m) CInt(m.Groups(1).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ViewerPrintsEveryLineOnceInsideTheMarginsAndPreviewsAfterPrinting()
+        Dim rtb As RichTextBox = frmViewer.rtbTextViewer
+        rtb.Text = String.Join(vbCrLf, Enumerable.Range(1, 180).Select(Function(i) "Line " & Format(i, "000") & " " & New String("x"c, If(i Mod 17 = 0, 120, 30))))
+        With GlobalPageSetup
+            .HeaderInclude = True : .HeaderDrawLineSeparator = True
+            .HeaderTextLeft = "&f" : .HeaderTextCenter = "Page &p of &P" : .HeaderTextRight = "&d"
+            .FooterInclude = True : .FooterTextLeft = "Left" : .FooterTextCenter = "Centre" : .FooterTextRight = "Right"
+            .PrintLineNumbers = True : .WordWrap = True
+            .MarginLeft = 0.75 : .MarginRight = 0.75 : .MarginTop = 0.75 : .MarginBottom = 0.75
+        End With
+        Dim ClickPrint = Sub()
+                             frmViewer.tsmiFile.PerformClick()
+                             frmViewer.tsmiFilePrint.PerformClick()
+                         End Sub
+        ' Lines 10 to 20, selected through the line break of line 20, print as lines 10 to 20.
+        rtb.Select(rtb.GetFirstCharIndexFromLine(9), rtb.GetFirstCharIndexFromLine(20) - rtb.GetFirstCharIndexFromLine(9))
+        Dim strSelection As String = PrintedPdfs(Sub() AnswerDialog(ClickPrint, "&Selection", "OK")).Single()
+        Assert.Equal(Enumerable.Range(10, 11), PrintedLineNumbers(PdfText(strSelection, "-layout")))
+
+        Dim strPdf As String = PrintedPdfs(Sub() AnswerDialog(ClickPrint, "OK")).Single()
+        Dim strText As String = PdfText(strPdf, "-layout")
+        Assert.Equal(Enumerable.Range(1, 180), PrintedLineNumbers(strText))
+        Dim strPages() As String = strText.TrimEnd(vbFormFeed).Split(vbFormFeed)
+        For intPage As Integer = 1 To strPages.Length
+            Assert.Matches("Unnamed +Page " & intPage & " of " & strPages.Length & " +\d\d/\d\d/\d{4}", strPages(intPage - 1))
+            Assert.Matches("Left +Centre +Right", strPages(intPage - 1))
+        Next
+
+        ' Every word lies inside the margins of 0.75 inch (54 points), less the hard margin.
+        Dim strBoxes As String = PdfText(strPdf, "-bbox")
+        Dim mPage As Match = Regex.Match(strBoxes, "<page width=""([\d.]+)"" height=""([\d.]+)""")
+        Dim dblWidth As Double = Val(mPage.Groups(1).Value), dblHeight As Double = Val(mPage.Groups(2).Value)
+        For Each mBox As Match In Regex.Matches(strBoxes, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)""")
+            Assert.InRange(Val(mBox.Groups(1).Value), 52, dblWidth - 54)
+            Assert.InRange(Val(mBox.Groups(2).Value), 52, dblHeight - 54)
+            Assert.InRange(Val(mBox.Groups(3).Value), 54, dblWidth - 53)
+            Assert.InRange(Val(mBox.Groups(4).Value), 54, dblHeight - 53)
+        Next
+
+        ' A preview after a print lays the pages out for the screen and prints none.
+        Dim intPreviewPages As Integer = 0
+        AddHandler GlobalPrintDocument.PrintPage, Sub() intPreviewPages += 1
+        Assert.Empty(PrintedPdfs(Sub() AnswerDialog(Sub() frmViewer.tsmiFilePrintPreview.PerformClick())))
+        Assert.Equal(strPages.Length, intPreviewPages)
+
+    End Sub
+
     <Fact>
     Public Sub LastLineWithoutLineBreakIsPrinted()
         ' The page break ends page 1; the one-character last line, with no line break after it, is

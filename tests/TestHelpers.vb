@@ -49,6 +49,37 @@ Module TestHelpers
     End Function
 
     ''' <summary>
+    ''' Runs the action and answers the modal dialog that it shows: checks or clicks the controls
+    ''' of these texts, in order, and closes the dialog if it is still open.
+    ''' </summary>
+    Public Sub AnswerDialog(ByVal actRun As Action, ByVal ParamArray strControls() As String)
+        Dim tmrAnswer As New Timer With {.Interval = 500}
+        AddHandler tmrAnswer.Tick, Sub()
+                                       Dim frmDialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal And f.Visible)
+                                       If frmDialog Is Nothing Then Exit Sub
+                                       tmrAnswer.Stop()
+                                       frmDialog.Refresh()
+                                       Application.DoEvents()
+                                       For Each strText As String In strControls
+                                           Dim ctlFound As Control = FindControl(frmDialog, strText)
+                                           If TypeOf ctlFound Is RadioButton Then CType(ctlFound, RadioButton).Checked = True Else CType(ctlFound, Button).PerformClick()
+                                       Next
+                                       If frmDialog.Visible Then frmDialog.Close()
+                                   End Sub
+        tmrAnswer.Start()
+        actRun()
+        tmrAnswer.Stop()
+    End Sub
+
+    Private Function FindControl(ByVal ctlParent As Control, ByVal strText As String) As Control
+        For Each ctlChild As Control In ctlParent.Controls
+            Dim ctlFound As Control = If(ctlChild.Text = strText, ctlChild, FindControl(ctlChild, strText))
+            If ctlFound IsNot Nothing Then Return ctlFound
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' Raises a control's protected event method, as the window system would. No events are
     ''' processed after it, so the real pointer of the display does not move over the form.
     ''' </summary>
