@@ -878,8 +878,8 @@ Public Module modPrinting
                 Paginating = True
                 Dim blnMorePages As Boolean = True
                 PrintingPage = 1
-                PrintingAtCharIndex = 1
-                PrintingToCharIndex = GlobalPrintingFromTextbox.TextLength + 1
+                ' Only the text to be printed is counted, a selection's lines alone.
+                SetPrintingRange()
 
                 Do
                     TotalPageCount = PrintingPage
@@ -904,6 +904,14 @@ Public Module modPrinting
         PrintingAtLineIndex = 1
         PrintingAtCharIndexInLine = 1
 
+        SetPrintingRange()
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets the characters to print: the whole text, or the whole lines of the selection.
+    ''' </summary>
+    Private Sub SetPrintingRange()
         With GlobalPrintingFromTextbox
             ' Both indexes are 1-based and the end is exclusive, so the whole text ends one past
             ' its length.
@@ -928,7 +936,6 @@ Public Module modPrinting
                 PrintingToCharIndex = FirstCharIndexAfterLine(EndPrintAtLine) + 1
             End If
         End With
-
     End Sub
 
     Private Sub GlobalPrint_EndPrintEvent(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles GlobalPrintDocument.EndPrint

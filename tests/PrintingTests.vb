@@ -73,10 +73,12 @@ Public Class PrintingTests
                              frmViewer.tsmiFile.PerformClick()
                              frmViewer.tsmiFilePrint.PerformClick()
                          End Sub
-        ' Lines 10 to 20, selected through the line break of line 20, print as lines 10 to 20.
+        ' Lines 10 to 20, selected through the line break of line 20, print as lines 10 to 20 on
+        ' their one page.
         rtb.Select(rtb.GetFirstCharIndexFromLine(9), rtb.GetFirstCharIndexFromLine(20) - rtb.GetFirstCharIndexFromLine(9))
-        Dim strSelection As String = PrintedPdfs(Sub() AnswerDialog(ClickPrint, "&Selection", "OK")).Single()
-        Assert.Equal(Enumerable.Range(10, 11), PrintedLineNumbers(PdfText(strSelection, "-layout")))
+        Dim strSelection As String = PdfText(PrintedPdfs(Sub() AnswerDialog(ClickPrint, "&Selection", "OK")).Single(), "-layout")
+        Assert.Equal(Enumerable.Range(10, 11), PrintedLineNumbers(strSelection))
+        Assert.Contains("Page 1 of 1", strSelection)
 
         Dim strPdf As String = PrintedPdfs(Sub() AnswerDialog(ClickPrint, "OK")).Single()
         Dim strText As String = PdfText(strPdf, "-layout")
