@@ -591,9 +591,10 @@ Partial Public Class frmLansatixHydroMain
 
         PageImage = modMisc.GetFormImage(Me, True)
 
-        ' Centres the image across the printable width. For example, width 850 and image 650 give
-        ' (850 − 650) / 2 = 100. CInt rounds a half to even, so 100.5 becomes 100.
-        StartX = CInt((e.PageSettings.PrintableArea.Width - PageImage.Size.Width) / 2)
+        ' Centres the image across the page, whose printable area Mono gives as 0 wide. For example,
+        ' width 850 and image 650 give (850 − 650) / 2 = 100. CInt rounds a half to even, so 100.5
+        ' becomes 100.
+        StartX = CInt((e.PageBounds.Width - PageImage.Size.Width) / 2)
         e.Graphics.DrawImage(PageImage, StartX, 0)
         ' HasMorePages is never set, so exactly one page prints. A fresh image is taken and
         ' disposed on each page.

@@ -276,12 +276,29 @@ Module modMisc
     Public Function GetFormImage(ByRef MyForm As System.Windows.Forms.Control, ByVal include_borders As Boolean) As Bitmap
         Dim bm_all As Bitmap
         Dim wid As Integer, hgt As Integer
-        wid = MyForm.Width
-        hgt = MyForm.Height
 
-        ' Drop the control into the bitmap.
+        ' Find the display's upper left corner.
+        Dim pt As New Point(0, 0)
+        ' Offset of the client area inside the window. Example: an 8-pixel border and a 31-pixel
+        ' caption give dx = 8, dy = 31.
+        pt = MyForm.PointToScreen(pt)
+        Dim dx As Integer = pt.X - MyForm.Left
+        Dim dy As Integer = pt.Y - MyForm.Top
+
+        ' The window as seen: the client area within borders of dx and below a caption of dy. With
+        ' no window manager to draw a frame, both are 0.
+        wid = MyForm.ClientSize.Width + 2 * dx
+        hgt = MyForm.ClientSize.Height + dy + dx
+
+        ' Copy the window from the screen into the bitmap, as Mono's DrawToBitmap paints only the
+        ' form's background. It is repainted first, so that a menu or dialog just closed over it
+        ' is gone.
         bm_all = New Bitmap(wid, hgt)
-        MyForm.DrawToBitmap(bm_all, New System.Drawing.Rectangle(0, 0, wid, hgt))
+        MyForm.Refresh()
+        Application.DoEvents()
+        Using gr_all As Graphics = Graphics.FromImage(bm_all)
+            gr_all.CopyFromScreen(MyForm.Left, MyForm.Top, 0, 0, bm_all.Size)
+        End Using
 
         ' If we want to include the borders,
         ' just return the bitmap.
@@ -295,14 +312,6 @@ Module modMisc
         wid = MyForm.ClientSize.Width
         hgt = MyForm.ClientSize.Height
         Dim bm_small As New Bitmap(wid, hgt)
-
-        ' Find the display's upper left corner.
-        Dim pt As New Point(0, 0)
-        ' Offset of the client area inside the window. Example: an 8-pixel border and a 31-pixel
-        ' caption give dx = 8, dy = 31.
-        pt = MyForm.PointToScreen(pt)
-        Dim dx As Integer = pt.X - MyForm.Left
-        Dim dy As Integer = pt.Y - MyForm.Top
 
         ' Cut out what we want.
         Dim gr_small As Graphics = Graphics.FromImage(bm_small)

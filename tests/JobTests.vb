@@ -226,16 +226,26 @@ Public Class JobTests
 
         Assert.NotEqual("", AnswerMessageBox(Sub() frmChart.CopyChartToClipboard()))
         Assert.True(Clipboard.ContainsImage())
-        Assert.Equal(1, PagesPrinted(frmChart.MyPrintDocument))
+        Assert.Single(PagesPrinted(frmChart.MyPrintDocument))
     End Sub
 
     <Fact>
     Public Sub MainWindowMenuCopiesAndPrintsTheForm()
         Dim frmMain As frmLansatixHydroMain = StartMainForm()
+        frmMain.ProjectNumber.Text = "WWWWWWWW"
         Clipboard.Clear()
         frmMain.mnuCopyToClipboard.PerformClick()
-        Assert.True(Clipboard.ContainsImage())
-        Assert.Equal(1, PagesPrinted(frmMain.PrintMainFormDocument))
+        ' The image shows the typed field: dark text on its white box.
+        Dim rctField As New Rectangle(frmMain.txtProjectNumber.PointToScreen(Point.Empty) - CType(frmMain.Location, Size), frmMain.txtProjectNumber.ClientSize)
+        Dim bmpForm As Bitmap = ClipboardImage()
+        Dim sngBrightness() As Single = Enumerable.Range(rctField.Left, rctField.Width).SelectMany(Function(x) Enumerable.Range(rctField.Top, rctField.Height).Select(Function(y) bmpForm.GetPixel(x, y).GetBrightness())).ToArray()
+        Assert.True(sngBrightness.Min() < 0.3 And sngBrightness.Max() > 0.9)
+
+        ' The form's image is centred on the page.
+        Using bmpPage As Bitmap = CType(PagesPrinted(frmMain.PrintMainFormDocument).Single().Image, Bitmap)
+            Dim intDrawn() As Integer = Enumerable.Range(0, bmpPage.Width).Where(Function(x) bmpPage.GetPixel(x, 50).GetBrightness() < 0.99).ToArray()
+            Assert.InRange(intDrawn.First() - (bmpPage.Width - 1 - intDrawn.Last()), -2, 2)
+        End Using
     End Sub
 
     <Fact>

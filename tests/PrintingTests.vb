@@ -23,7 +23,7 @@ Public Class PrintingTests
     Private Function PrintedPages(ByVal strText As String) As Integer
         frmViewer.rtbTextViewer.Text = strText
         GlobalPrintingFromTextbox = frmViewer.rtbTextViewer
-        Return PagesPrinted(GlobalPrintDocument)
+        Return PagesPrinted(GlobalPrintDocument).Length
     End Function
 
     ''' <summary>

@@ -80,6 +80,15 @@ Module TestHelpers
     End Function
 
     ''' <summary>
+    ''' The image on the clipboard. Mono's Clipboard.GetImage gives Nothing for an image, so it is
+    ''' read where Mono's X11 driver keeps it.
+    ''' </summary>
+    Public Function ClipboardImage() As Bitmap
+        Dim objClipboard As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Clipboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Return objClipboard.GetType().GetField("image_source", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(objClipboard)
+    End Function
+
+    ''' <summary>
     ''' Raises a control's protected event method, as the window system would. No events are
     ''' processed after it, so the real pointer of the display does not move over the form.
     ''' </summary>
@@ -116,12 +125,12 @@ Module TestHelpers
 
     ''' <summary>
     ''' Prints the document, as its dialog's OK would, to a print controller that keeps the pages;
-    ''' returns how many there were.
+    ''' returns them.
     ''' </summary>
-    Public Function PagesPrinted(ByVal docPrint As Printing.PrintDocument) As Integer
+    Public Function PagesPrinted(ByVal docPrint As Printing.PrintDocument) As Printing.PreviewPageInfo()
         Dim pcPages As New Printing.PreviewPrintController
         docPrint.PrintController = pcPages
         docPrint.Print()
-        Return pcPages.GetPreviewPageInfo().Length
+        Return pcPages.GetPreviewPageInfo()
     End Function
 End Module
