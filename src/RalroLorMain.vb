@@ -332,7 +332,7 @@ Module RalroLorMain
                     sb.Append("Gage Station                  " & .GageStationNumber & " " & .GageStationName & LF)
                     sb.Append("                              " & .GageStationDischargeData & LF)
                 End If
-                sb.Append("Gage Drainage Area (Sq. Miles)" & DoubleToPrintString(dblGageArea, "0.00", 10, -1) & LF)
+                sb.Append("Gage Drainage Area (Sq. Mi.)  " & DoubleToPrintString(dblGageArea, "0.00", 10, -1) & LF)
                 If Not blnInRange Then
                     sb.Append("Drainage area is outside 0.5 to 1.5 times the gage's: regression discharges are not weighted." & LF)
                 End If

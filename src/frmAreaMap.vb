@@ -12,6 +12,7 @@ Public Class frmAreaMap
 
     Private Sub frmAreaMap_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         InitMapForm(Me)
+        RestoreFormLocation(Me, False)
         InitCoordinateLabel(lblCoordinates)
     End Sub
 

@@ -483,7 +483,7 @@ Partial Public Class frmLansatixHydroMain
         End Set
     End Property
 
-    Private Sub GageStationData_ValueChanged(ByVal NewValue As Double, ByRef Cancel As Boolean) Handles UsgsGageDrainageArea.ValueChanged, UsgsGageDischarge1_5Year.ValueChanged, UsgsGageDischarge5Year.ValueChanged, UsgsGageDischarge10Year.ValueChanged, UsgsGageDischarge25Year.ValueChanged, UsgsGageDischarge50Year.ValueChanged, UsgsGageDischarge100Year.ValueChanged, UsgsGageDischarge200Year.ValueChanged, UsgsGageDischarge500Year.ValueChanged
+    Private Sub GageStationData_ValueChanged(ByVal NewValue As Double, ByRef Cancel As Boolean) Handles UsgsGageDrainageArea.ValueChanged, UsgsGageDischarge1_5Year.ValueChanged, UsgsGageDischarge2Year.ValueChanged, UsgsGageDischarge5Year.ValueChanged, UsgsGageDischarge10Year.ValueChanged, UsgsGageDischarge25Year.ValueChanged, UsgsGageDischarge50Year.ValueChanged, UsgsGageDischarge100Year.ValueChanged, UsgsGageDischarge200Year.ValueChanged, UsgsGageDischarge500Year.ValueChanged
         'The currently assigned gage data no longer applies.  
         'Just reset the gage data identifiers.
         Me.GageStationName = ""

@@ -723,12 +723,10 @@ Public Class frmTextViewer
         rtb = rtbTextViewer
         fntFont = New Font(strFontName, sngSizeInPoints, rtb.SelectionFont.Style)
 
-        ' rtb.Font is replaced first. MyTextViewerFont then takes the combo text as it stands
-        ' before tscboFont.Text is set to strFontName.
         rtb.Font = fntFont
 
         ' Save the file savefont name for future font view.
-        MyTextViewerFont = tscboFont.Text
+        MyTextViewerFont = strFontName
         ' The size actually applied is stored, not the argument.
         MyTextViewerFontSize = (rtb.Font.SizeInPoints)
         ' Change the font box text.
@@ -853,6 +851,9 @@ Public Class frmTextViewer
 
         ' Set the opened file name.
         rtbTextViewer.Modified = False
+        ' Mono's LoadFile keeps the undo history of the text before, so the opened file starts a
+        ' new one.
+        rtbTextViewer.ClearUndo()
         ' Modified is cleared just above, so a file that was only loaded does not prompt for
         ' saving on close.
         Me.Text = strFilename

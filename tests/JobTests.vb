@@ -97,6 +97,9 @@ Public Class JobTests
         frmGage.mnuWeightedAverageDischarge.PerformClick()
         Assert.Equal(3890, frmMain.UsgsGageDischarge100Year.Value)
         Assert.Equal("Weighted Average or Best Estimate Discharge Data", frmMain.GageStationDischargeData)
+        ' An edit of a discharge detaches the values from the station.
+        frmMain.UsgsGageDischarge2Year.Value = 3000
+        Assert.Equal("", frmMain.GageStationName & frmMain.GageStationNumber & frmMain.GageStationDischargeData)
     End Sub
 
     <Fact>
@@ -159,6 +162,13 @@ Public Class JobTests
         frmMain.btnFloodDepthAreaMap.PerformClick()
         Dim strTitles() As String = Application.OpenForms.OfType(Of frmAreaMap)().Select(Function(f) f.Text).ToArray()
         Assert.Equal({"North-South Fall Line", "USGS Flood Regions", "Flood Depth Areas"}, strTitles)
+        ' A map opens where it was closed, after a restart too.
+        OpenForm(Of frmAreaMap)().Location = New Point(700, 100)
+        CloseAllForms()
+        frmMain = StartMainForm()
+        frmMain.tcMethod.SelectedIndex = 3
+        frmMain.btnFloodDepthAreaMap.PerformClick()
+        Assert.Equal(New Point(700, 100), OpenForm(Of frmAreaMap)().Location)
     End Sub
 
     <Fact>

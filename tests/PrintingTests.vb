@@ -151,14 +151,26 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
-    Public Sub ViewerOpensAndSavesFiles()
+    Public Sub ViewerOpensAndSavesFilesInTheFontOfTheFirst()
         Dim strIn As String = IO.Path.GetTempFileName(), strOut As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(strIn, "first" & vbLf & "second")
+        ' The edits of the text before are not undone on the opened file.
+        frmViewer.rtbTextViewer.Text = "earlier text"
+        frmViewer.rtbTextViewer.Select(0, 7)
+        frmViewer.rtbTextViewer.SelectedText = "later"
         Assert.True(frmViewer.OpenFile(strIn))
+        frmViewer.tsmiEdit.PerformClick()
+        frmViewer.tsmiEditUndo.PerformClick()
         Assert.Equal("first" & vbLf & "second", frmViewer.rtbTextViewer.Text.Replace(vbCr, ""))
         frmViewer.rtbTextViewer.AppendText(vbLf & "third")
         frmViewer.SaveFile(strOut)
         Assert.Equal("first" & vbLf & "second" & vbLf & "third", IO.File.ReadAllText(strOut).Replace(vbCr, ""))
         Assert.Equal(IO.Path.GetDirectoryName(strOut), ImageDirectory)
+
+        ' A second viewer shows its text in the first one's font, and names it.
+        Dim frmSecond As New frmTextViewer
+        frmSecond.Show()
+        Assert.Equal("Courier New", frmSecond.tscboFont.Text)
+        Assert.Equal(frmViewer.rtbTextViewer.Font.Name, frmSecond.rtbTextViewer.Font.Name)
     End Sub
 End Class
