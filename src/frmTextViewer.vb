@@ -854,6 +854,7 @@ Public Class frmTextViewer
         ' Mono's LoadFile keeps the undo history of the text before, so the opened file starts a
         ' new one.
         rtbTextViewer.ClearUndo()
+        TextChanged_Event(Nothing, Nothing)
         ' Modified is cleared just above, so a file that was only loaded does not prompt for
         ' saving on close.
         Me.Text = strFilename

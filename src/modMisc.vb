@@ -292,12 +292,14 @@ Module modMisc
 
         ' Copy the window from the screen into the bitmap, as Mono's DrawToBitmap paints only the
         ' form's background. It is repainted first, so that a menu or dialog just closed over it
-        ' is gone.
+        ' is gone. Only the part on the screen is copied, as Mono refuses a region beyond it; the
+        ' rest of the bitmap stays blank.
         bm_all = New Bitmap(wid, hgt)
         MyForm.Refresh()
         Application.DoEvents()
+        Dim rctSeen As Rectangle = Rectangle.Intersect(New Rectangle(MyForm.Left, MyForm.Top, wid, hgt), Screen.FromControl(MyForm).Bounds)
         Using gr_all As Graphics = Graphics.FromImage(bm_all)
-            gr_all.CopyFromScreen(MyForm.Left, MyForm.Top, 0, 0, bm_all.Size)
+            gr_all.CopyFromScreen(rctSeen.X, rctSeen.Y, rctSeen.X - MyForm.Left, rctSeen.Y - MyForm.Top, rctSeen.Size)
         End Using
 
         ' If we want to include the borders,

@@ -542,7 +542,6 @@ Public Module modPrinting
     ''' advances by one on every exit.
     ''' </summary>
     Private Sub PrintPage(ByVal UseGraphics As Drawing.Graphics, ByVal blnPrintPage As Boolean, ByRef blnHasMorePages As Boolean)
-        TextHeight = PrinterMainBodyFont.GetHeight(100)
         blnHasMorePages = True
 
         xPos = PageLeftMargin
@@ -550,6 +549,8 @@ Public Module modPrinting
 
         PrintHeader(UseGraphics, blnPrintPage)
         PrintFooter(UseGraphics, blnPrintPage)
+        ' The header and footer set their own fonts' heights; the body rows are spaced by its own.
+        TextHeight = PrinterMainBodyFont.GetHeight(100)
 
 #Region "   Print Page Boundaries"
 
@@ -645,7 +646,7 @@ Public Module modPrinting
             Dim strTextToPrint As String = ""
             Dim BackCharsCount As Integer = 0
 
-            Do While (yPos <= yPositionAboveFooter And PrintingAtCharIndex < PrintingToCharIndex)
+            Do While (yPos + TextHeight <= yPositionAboveFooter And PrintingAtCharIndex < PrintingToCharIndex)
                 ' PrintingAtCharIndex is 1-based for Mid, while the RichTextBox calls are 0-based,
                 ' so one is subtracted here. CharsToPosition is the 0-based index of the last
                 ' character of the current line, including its line break. Example: reading from
@@ -722,9 +723,10 @@ Public Module modPrinting
                             ctrSubstring = strTextFromLine.Length + 1
                         End If
 
-                        ' The page can end inside a wrapped line. PrintingAtCharIndex already
-                        ' points past the part that was printed.
-                        If yPos >= yPositionAboveFooter Then
+                        ' The page can end inside a wrapped line, when its next row would not end
+                        ' above the footer. PrintingAtCharIndex already points past the part that
+                        ' was printed.
+                        If yPos + TextHeight > yPositionAboveFooter Then
                             blnHasMorePages = IIf(PrintingAtCharIndex >= PrintingToCharIndex, False, True)
                             PrintingPage += 1
                             Exit Sub

@@ -243,19 +243,29 @@ Public Class JobTests
     Public Sub MainWindowMenuCopiesAndPrintsTheForm()
         Dim frmMain As frmLansatixHydroMain = StartMainForm()
         frmMain.ProjectNumber.Text = "WWWWWWWW"
-        Clipboard.Clear()
-        frmMain.mnuCopyToClipboard.PerformClick()
         ' The image shows the typed field: dark text on its white box.
-        Dim rctField As New Rectangle(frmMain.txtProjectNumber.PointToScreen(Point.Empty) - CType(frmMain.Location, Size), frmMain.txtProjectNumber.ClientSize)
-        Dim bmpForm As Bitmap = ClipboardImage()
-        Dim sngBrightness() As Single = Enumerable.Range(rctField.Left, rctField.Width).SelectMany(Function(x) Enumerable.Range(rctField.Top, rctField.Height).Select(Function(y) bmpForm.GetPixel(x, y).GetBrightness())).ToArray()
-        Assert.True(sngBrightness.Min() < 0.3 And sngBrightness.Max() > 0.9)
+        Dim ShowsTypedField = Sub()
+                                  Clipboard.Clear()
+                                  frmMain.mnuCopyToClipboard.PerformClick()
+                                  Dim rctField As New Rectangle(frmMain.txtProjectNumber.PointToScreen(Point.Empty) - CType(frmMain.Location, Size), frmMain.txtProjectNumber.ClientSize)
+                                  Dim bmpForm As Bitmap = ClipboardImage()
+                                  Dim sngBrightness() As Single = Enumerable.Range(rctField.Left, rctField.Width).SelectMany(Function(x) Enumerable.Range(rctField.Top, rctField.Height).Select(Function(y) bmpForm.GetPixel(x, y).GetBrightness())).ToArray()
+                                  Assert.True(sngBrightness.Min() < 0.3 And sngBrightness.Max() > 0.9)
+                              End Sub
+        ' Partly off the screen, the part on it is copied and printed; back on it, the whole form.
+        Dim rctScreen As Rectangle = Screen.FromControl(frmMain).Bounds
+        frmMain.Location = New Point(rctScreen.Right - 300, rctScreen.Bottom - 200)
+        ShowsTypedField()
+        Assert.Single(PagesPrinted(frmMain.PrintMainFormDocument))
+        frmMain.Location = New Point(rctScreen.Left + 100, rctScreen.Top + 100)
+        ShowsTypedField()
 
         ' The form's image is centred on the page.
         Using bmpPage As Bitmap = CType(PagesPrinted(frmMain.PrintMainFormDocument).Single().Image, Bitmap)
             Dim intDrawn() As Integer = Enumerable.Range(0, bmpPage.Width).Where(Function(x) bmpPage.GetPixel(x, 50).GetBrightness() < 0.99).ToArray()
             Assert.InRange(intDrawn.First() - (bmpPage.Width - 1 - intDrawn.Last()), -2, 2)
         End Using
+
     End Sub
 
     <Fact>

@@ -65,7 +65,7 @@ Public Class PrintingTests
         With GlobalPageSetup
             .HeaderInclude = True : .HeaderDrawLineSeparator = True
             .HeaderTextLeft = "&f" : .HeaderTextCenter = "Page &p of &P" : .HeaderTextRight = "&d"
-            .FooterInclude = True : .FooterTextLeft = "Left" : .FooterTextCenter = "Centre" : .FooterTextRight = "Right"
+            .FooterInclude = True : .FooterFontSize = 6 : .FooterTextLeft = "Left" : .FooterTextCenter = "Centre" : .FooterTextRight = "Right"
             .PrintLineNumbers = True : .WordWrap = True
             .MarginLeft = 0.75 : .MarginRight = 0.75 : .MarginTop = 0.75 : .MarginBottom = 0.75
         End With
@@ -98,6 +98,16 @@ Public Class PrintingTests
             Assert.InRange(Val(mBox.Groups(2).Value), 52, dblHeight - 54)
             Assert.InRange(Val(mBox.Groups(3).Value), 54, dblWidth - 53)
             Assert.InRange(Val(mBox.Groups(4).Value), 54, dblHeight - 53)
+        Next
+        ' On each page the body rows, spaced by the body font's height and not the smaller footer
+        ' font's, do not overlap, and the last row of a full page ends above the footer's row.
+        For Each strPage As String In strBoxes.Split({"<page "}, StringSplitOptions.None).Skip(1)
+            Dim mWords() As Match = Regex.Matches(strPage, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">([^<]*)</word>").Cast(Of Match)().ToArray()
+            Dim dblFooterTop As Double = Val(mWords.Single(Function(m) m.Groups(3).Value = "Left").Groups(1).Value)
+            Dim dblRows() As Double = mWords.Select(Function(m) Val(m.Groups(1).Value)).Where(Function(d) d < dblFooterTop).Distinct().OrderBy(Function(d) d).ToArray()
+            Dim dblPitch As Double = dblRows.Last() - dblRows(dblRows.Length - 2)
+            Assert.InRange(dblPitch, mWords.Max(Function(m) Val(m.Groups(2).Value) - Val(m.Groups(1).Value)), dblHeight)
+            Assert.InRange(dblFooterTop - dblRows.Last(), dblPitch, dblHeight)
         Next
 
         ' A preview after a print lays the pages out for the screen and prints none.
@@ -159,6 +169,7 @@ Public Class PrintingTests
         frmViewer.rtbTextViewer.Select(0, 7)
         frmViewer.rtbTextViewer.SelectedText = "later"
         Assert.True(frmViewer.OpenFile(strIn))
+        Assert.False(frmViewer.tsbUndo.Enabled Or frmViewer.cmsiUndo.Enabled)
         frmViewer.tsmiEdit.PerformClick()
         frmViewer.tsmiEditUndo.PerformClick()
         Assert.Equal("first" & vbLf & "second", frmViewer.rtbTextViewer.Text.Replace(vbCr, ""))
