@@ -265,7 +265,6 @@ Public Class JobTests
             Dim intDrawn() As Integer = Enumerable.Range(0, bmpPage.Width).Where(Function(x) bmpPage.GetPixel(x, 50).GetBrightness() < 0.99).ToArray()
             Assert.InRange(intDrawn.First() - (bmpPage.Width - 1 - intDrawn.Last()), -2, 2)
         End Using
-
     End Sub
 
     <Fact>
