@@ -580,6 +580,9 @@ Partial Public Class frmLansatixHydroMain
 
 
         If PrintMainFormDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Mono's dialog has the page printed under a status window, and the form's image is
+            ' copied from the screen, so that window would be printed over the form.
+            Me.PrintMainFormDocument.PrintController = New System.Drawing.Printing.StandardPrintController
             Me.PrintMainFormDocument.Print()
         End If
         'Do Nothing on Cancel (DialogResult.Cancel)

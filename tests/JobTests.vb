@@ -243,28 +243,35 @@ Public Class JobTests
     Public Sub MainWindowMenuCopiesAndPrintsTheForm()
         Dim frmMain As frmLansatixHydroMain = StartMainForm()
         frmMain.ProjectNumber.Text = "WWWWWWWW"
-        ' The image shows the typed field: dark text on its white box.
-        Dim ShowsTypedField = Sub()
-                                  Clipboard.Clear()
-                                  frmMain.mnuCopyToClipboard.PerformClick()
-                                  Dim rctField As New Rectangle(frmMain.txtProjectNumber.PointToScreen(Point.Empty) - CType(frmMain.Location, Size), frmMain.txtProjectNumber.ClientSize)
-                                  Dim bmpForm As Bitmap = ClipboardImage()
-                                  Dim sngBrightness() As Single = Enumerable.Range(rctField.Left, rctField.Width).SelectMany(Function(x) Enumerable.Range(rctField.Top, rctField.Height).Select(Function(y) bmpForm.GetPixel(x, y).GetBrightness())).ToArray()
+        ' An image of the form, here from this left edge, shows the typed field: dark text on its
+        ' white box.
+        Dim ShowsTypedField = Sub(bmpImage As Bitmap, intLeft As Integer)
+                                  Dim rctField As New Rectangle(frmMain.txtProjectNumber.PointToScreen(Point.Empty) - CType(frmMain.Location, Size) + New Size(intLeft, 0), frmMain.txtProjectNumber.ClientSize)
+                                  Dim sngBrightness() As Single = Enumerable.Range(rctField.Left, rctField.Width).SelectMany(Function(x) Enumerable.Range(rctField.Top, rctField.Height).Select(Function(y) bmpImage.GetPixel(x, y).GetBrightness())).ToArray()
                                   Assert.True(sngBrightness.Min() < 0.3 And sngBrightness.Max() > 0.9)
                               End Sub
-        ' Partly off the screen, the part on it is copied and printed; back on it, the whole form.
+        Dim CopiesTypedField = Sub()
+                                   Clipboard.Clear()
+                                   frmMain.mnuCopyToClipboard.PerformClick()
+                                   ShowsTypedField(ClipboardImage(), 0)
+                               End Sub
+        ' Printed through the menu and its dialog, the page shows the form centred, with no status
+        ' window over it. At 100 dots an inch, a dot of the page is a pixel of the form.
         Dim rctScreen As Rectangle = Screen.FromControl(frmMain).Bounds
-        frmMain.Location = New Point(rctScreen.Right - 300, rctScreen.Bottom - 200)
-        ShowsTypedField()
-        Assert.Single(PagesPrinted(frmMain.PrintMainFormDocument))
         frmMain.Location = New Point(rctScreen.Left + 100, rctScreen.Top + 100)
-        ShowsTypedField()
-
-        ' The form's image is centred on the page.
-        Using bmpPage As Bitmap = CType(PagesPrinted(frmMain.PrintMainFormDocument).Single().Image, Bitmap)
+        Dim strPng As String = IO.Path.Combine(IO.Path.GetTempPath(), "MainForm")
+        RunCommand("pdftoppm", "-r 100 -singlefile -png """ & PrintedPdfs(Sub() AnswerDialog(Sub() frmMain.mnuPrintForm.PerformClick(), "OK")).Single() & """ " & strPng)
+        Using bmpPage As New Bitmap(strPng & ".png")
             Dim intDrawn() As Integer = Enumerable.Range(0, bmpPage.Width).Where(Function(x) bmpPage.GetPixel(x, 50).GetBrightness() < 0.99).ToArray()
             Assert.InRange(intDrawn.First() - (bmpPage.Width - 1 - intDrawn.Last()), -2, 2)
+            ShowsTypedField(bmpPage, intDrawn.First())
         End Using
+        CopiesTypedField()
+
+        ' Partly off the screen, the part on it is copied and printed.
+        frmMain.Location = New Point(rctScreen.Right - 300, rctScreen.Bottom - 200)
+        CopiesTypedField()
+        Assert.Single(PagesPrinted(frmMain.PrintMainFormDocument))
     End Sub
 
     <Fact>

@@ -27,31 +27,10 @@ Public Class PrintingTests
     End Function
 
     ''' <summary>
-    ''' Runs the print or preview; returns the PDFs that the CUPS PDF printer wrote for it.
-    ''' </summary>
-    Private Function PrintedPdfs(ByVal actPrint As Action) As String()
-        Dim strFolder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        IO.Directory.CreateDirectory(strFolder)
-        Dim strBefore() As String = IO.Directory.GetFiles(strFolder)
-        actPrint()
-        ' The printer has written its files once its queue is empty.
-        Do While RunCommand("lpstat", "-o") <> ""
-            Threading.Thread.Sleep(200)
-        Loop
-        Return IO.Directory.GetFiles(strFolder).Except(strBefore).ToArray()
-    End Function
-
-    ''' <summary>
     ''' The PDF's text, read with pdftotext and these options; pages end in form feeds.
     ''' </summary>
     Private Function PdfText(ByVal strPdf As String, ByVal strOptions As String) As String
         Return RunCommand("pdftotext", strOptions & " """ & strPdf & """ -")
-    End Function
-
-    Private Function RunCommand(ByVal strCommand As String, ByVal strArguments As String) As String
-        Using prcRun As Process = Process.Start(New ProcessStartInfo(strCommand, strArguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return prcRun.StandardOutput.ReadToEnd()
-        End Using
     End Function
 
     Private Function PrintedLineNumbers(ByVal strText As String) As Integer()

@@ -133,4 +133,25 @@ Module TestHelpers
         docPrint.Print()
         Return pcPages.GetPreviewPageInfo()
     End Function
+
+    ''' <summary>
+    ''' Runs the print or preview; returns the PDFs that the CUPS PDF printer wrote for it.
+    ''' </summary>
+    Public Function PrintedPdfs(ByVal actPrint As Action) As String()
+        Dim strFolder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        IO.Directory.CreateDirectory(strFolder)
+        Dim strBefore() As String = IO.Directory.GetFiles(strFolder)
+        actPrint()
+        ' The printer has written its files once its queue is empty.
+        Do While RunCommand("lpstat", "-o") <> ""
+            Threading.Thread.Sleep(200)
+        Loop
+        Return IO.Directory.GetFiles(strFolder).Except(strBefore).ToArray()
+    End Function
+
+    Public Function RunCommand(ByVal strCommand As String, ByVal strArguments As String) As String
+        Using prcRun As Process = Process.Start(New ProcessStartInfo(strCommand, strArguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return prcRun.StandardOutput.ReadToEnd()
+        End Using
+    End Function
 End Module
