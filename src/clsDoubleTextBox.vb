@@ -317,7 +317,8 @@ Public Class clsDoubleTextBox
                 m_dblLowerLimit = -1.0E+50
                 m_blnCheckLowerLimit = False
             End If
-            m_strValidCharacters = CStr("0123456789." & IIf(dblLimit <= 0, "", "-"))
+            ' The minus sign is a valid key only where negative values are allowed.
+            m_strValidCharacters = CStr("0123456789." & IIf(dblLimit <= 0, "-", ""))
 
         End Set
     End Property
@@ -463,11 +464,18 @@ Public Class clsDoubleTextBox
         End If
         'get and set the value
         m_blnValueChanged = True
+        Dim dblOldValue As Double = m_dblValue
         Dim dblNewValue As Double = StringToDouble(m_objTextBox.Text, 1)
         CheckValue(dblNewValue)
 
         ' As in the Value setter, the event carries the parsed value before clamping.
         RaiseEvent ValueChanged(dblNewValue, blnCancel)
+        ' A handler that cancels puts back the value held before the edit.
+        If blnCancel Then
+            blnCancel = False
+            m_blnValueChanged = False
+            CheckValue(dblOldValue)
+        End If
 
     End Sub
     '=========================================================================

@@ -246,6 +246,7 @@ Public Class clsGageStation
         End Get
         Set(ByVal value As Double)
             m_dblLogPearsonDischarge(3) = value
+            CheckForDischarges()
         End Set
     End Property
 
@@ -317,6 +318,7 @@ Public Class clsGageStation
     Public Sub LogPearsonDischarge(ByVal intIndex As Int32, ByVal dblDischarge As Double)
         If intIndex >= 0 And intIndex <= 8 Then
             m_dblLogPearsonDischarge(intIndex) = dblDischarge
+            CheckForDischarges()
         End If
     End Sub
 
@@ -426,6 +428,7 @@ Public Class clsGageStation
     Public Sub WeightedAverageDischarge(ByVal intIndex As Int32, ByVal dblDischarge As Double)
         If intIndex >= 0 And intIndex <= 8 Then
             m_dblWeightedAverageDischarge(intIndex) = dblDischarge
+            CheckForDischarges()
         End If
     End Sub
 

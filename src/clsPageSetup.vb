@@ -342,7 +342,11 @@ Public Class clsPageSetup
             'This is a bit different that most dialog boxes because this one has many selections 'INSIDE' the form
             '
             '
-            If String.IsNullOrEmpty(CType(.Tag, String)) = True Then Exit Sub
+            ' The form is disposed once read, on the early exit too, so its handles are released.
+            If String.IsNullOrEmpty(CType(.Tag, String)) = True Then
+                .Dispose()
+                Exit Sub
+            End If
             ' Any other Tag value discards the user's edits.
             If .Tag.ToString = "1" Then
                 PrintLineNumbers = .PrintLineNumbers
@@ -384,6 +388,7 @@ Public Class clsPageSetup
                 ' application exits.
                 SavePageSetupSettings()
             End If
+            .Dispose()
 
         End With
     End Sub

@@ -156,6 +156,12 @@ Public Class clsPrecipitationMap
             Return -1
         End If
 
+        ' A single line has no neighbour to interpolate to, so its own intensity holds
+        ' everywhere.
+        If m_intNumberOfContourLines = 1 Then
+            Return m_Contours(0).Intensity
+        End If
+
         iLineFirst = 0
 
         clsLine = m_Contours(iLine)
@@ -260,20 +266,23 @@ Public Class clsPrecipitationMap
 
         ' The grid step is 2.5 drawing units: 49 columns (15 to 135) by 73 rows (5 to 185).
         ' Only points inside the state are written.
-        For dblY = 5 To 185 Step 2.5
+        ' The file is closed even when an intensity cannot be worked out.
+        Try
+            For dblY = 5 To 185 Step 2.5
 
-            For dblX = 15 To 135 Step 2.5
+                For dblX = 15 To 135 Step 2.5
 
-                If IsDgnPointInState(dblX, dblY) Then
-                    dblIntensity = GetIntensity(dblX, dblY, False)
-                    ' A written line looks like "2.125;xy=15.00,5.00".
-                    strLine = Format(dblIntensity, "0.000") + ";" + "xy=" + Format(dblX, "0.00") + "," + Format(dblY, "0.00")
-                    sw.WriteLine(strLine)
-                End If
-            Next dblX
+                    If IsDgnPointInState(dblX, dblY) Then
+                        dblIntensity = GetIntensity(dblX, dblY, False)
+                        ' A written line looks like "2.125;xy=15.00,5.00".
+                        strLine = Format(dblIntensity, "0.000") + ";" + "xy=" + Format(dblX, "0.00") + "," + Format(dblY, "0.00")
+                        sw.WriteLine(strLine)
+                    End If
+                Next dblX
 
-        Next dblY
-
-        sw.Close()
+            Next dblY
+        Finally
+            sw.Close()
+        End Try
     End Sub
 End Class

@@ -309,6 +309,7 @@ Public Class clsSmallStreamGageStation
     Public Sub LogPearsonDischarge(intIndex As Integer, ByVal dblDischarge As Double)
         If (intIndex >= 0 And intIndex <= 8) Then
             m_dblLogPearsonDischarge(intIndex) = dblDischarge
+            CheckForDischarges()
         End If
 
     End Sub
@@ -410,6 +411,7 @@ Public Class clsSmallStreamGageStation
     Public Sub WeightedAverageDischarge(intIndex As Integer, ByVal dblDischarge As Double)
         If (intIndex >= 0 And intIndex <= 8) Then
             m_dblWeightedAverageDischarge(intIndex) = dblDischarge
+            CheckForDischarges()
         End If
     End Sub
 

@@ -98,6 +98,13 @@ Public Class clsStringTextBox
             m_blnValueChanged = True
             m_strText = m_objTextBox.Text
             RaiseEvent ValueChanged(m_strText, blnCancel)
+            ' A handler that cancels puts back the value held when editing began.
+            If blnCancel Then
+                blnCancel = False
+                m_blnValueChanged = False
+                m_strText = m_strLastEntry
+                m_objTextBox.Text = m_strLastEntry
+            End If
         End If
     End Sub
 
@@ -117,7 +124,7 @@ Public Class clsStringTextBox
     Public Function Length() As Integer
         Length = m_strText.Length
     End Function
-    Public Function PrintString(Optional ByVal intPrintLength As VariantType = VariantType.Null, Optional ByVal intJustification As VariantType = VariantType.Null) As String
+    Public Function PrintString(Optional ByVal intPrintLength As Integer = 0, Optional ByVal intJustification As Integer = -1) As String
         ' Pads the string with spaces depending on arguments used.
         ' Justification = -1 "left" (default)
         '               = 0  "center"
@@ -127,14 +134,14 @@ Public Class clsStringTextBox
         Dim intLength As Integer
         Dim intJust As Integer
 
-        intLength = CInt(IIf(intPrintLength = VariantType.Null, m_strText.Length, CInt(intPrintLength)))
+        intLength = intPrintLength
         ' A text already at or beyond the width comes back unchanged and is never cut.
         If intLength <= 0 Or m_strText.Length >= intLength Then
             PrintString = m_strText
             Exit Function
         End If
 
-        intJust = CInt(IIf(intJustification = VariantType.Null, -1, CInt(intJustification)))
+        intJust = intJustification
         If intJust < 0 Then
             'left:
             strLeftPad = ""

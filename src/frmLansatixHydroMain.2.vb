@@ -187,9 +187,13 @@ Partial Public Class frmLansatixHydroMain
         For intLoop = 1 To intNumberDischargeFilesCreated
             TempFilePath = strBaseDischargeFilename & Format(intLoop, "000") & strBaseFilenameExtension
 
-            ' DeleteFile throws when the file is already gone, so each file is checked first.
+            ' DeleteFile throws when the file is already gone, so each file is checked first. A
+            ' file still open in another program stays, and the rest are still deleted.
             If My.Computer.FileSystem.FileExists(TempFilePath) = True Then
-                My.Computer.FileSystem.DeleteFile(TempFilePath)
+                Try
+                    My.Computer.FileSystem.DeleteFile(TempFilePath)
+                Catch ex As IO.IOException
+                End Try
             End If
         Next intLoop
 
@@ -197,7 +201,10 @@ Partial Public Class frmLansatixHydroMain
             TempFilePath = strBaseFloodDepthFilename & Format(intLoop, "000") & strBaseFilenameExtension
 
             If My.Computer.FileSystem.FileExists(TempFilePath) = True Then
-                My.Computer.FileSystem.DeleteFile(TempFilePath)
+                Try
+                    My.Computer.FileSystem.DeleteFile(TempFilePath)
+                Catch ex As IO.IOException
+                End Try
             End If
         Next intLoop
 

@@ -118,23 +118,27 @@ Public Class frmTextViewer
     Private Sub frmTextViewer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Make sure to ask if changes should be saved.
         If rtbTextViewer.Modified Then
-            ' Only Yes and No are offered, and the close goes ahead either way. This includes the
-            ' case where SaveFile shows its dialog and the user cancels it.
-            If MsgBox("Do you want to save the changes ?",
-                MsgBoxStyle.YesNo, "File has been changed") = MsgBoxResult.Yes Then
+            Dim rslt As MsgBoxResult = MsgBox("Do you want to save the changes ?",
+                MsgBoxStyle.YesNoCancel, "File has been changed")
+            If rslt = MsgBoxResult.Yes Then
                 SaveFile(m_OpenedFile)
+            End If
+            ' Cancel, or a save whose dialog was cancelled, keeps the form open with its text.
+            If rslt <> MsgBoxResult.No And rtbTextViewer.Modified Then
+                e.Cancel = True
+                Exit Sub
             End If
         End If
         ' Save the settings.
-        If MyTextViewerWindowState = FormWindowState.Normal Then
-            ' The test reads the stored setting, not Me.WindowState. A form that opened normal
-            ' keeps saving its bounds, and the state is only overwritten when the stored setting
-            ' was not Normal.
+        ' Only a normal window's bounds are its normal size. A minimized one is not stored, so
+        ' the next viewer does not open minimized.
+        If Me.WindowState = FormWindowState.Normal Then
             MyTextViewerWindowHeight = Me.Height
             MyTextViewerWindowWidth = Me.Width
             MyTextViewerWindowLeft = Me.Left
             MyTextViewerWindowTop = Me.Top
-        Else
+        End If
+        If Me.WindowState <> FormWindowState.Minimized Then
             MyTextViewerWindowState = Me.WindowState
         End If
     End Sub
@@ -401,9 +405,9 @@ Public Class frmTextViewer
     ' ============================================================================
     Private Sub FileClose_Event(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles tsmiFileClose.Click
-        ' Only the text is cleared. m_OpenedFile and the title keep the last file, so a later Save
-        ' writes there.
+        ' The file is closed too, so a later Save asks for a name.
         rtbTextViewer.Clear()
+        m_OpenedFile = ""
     End Sub
 
     ' ============================================================================
@@ -685,10 +689,10 @@ Public Class frmTextViewer
 
         ' Now check if we selected somehow a font with only 
         ' one character.
-        If (sngSize > 6) Then
-            ' The whole control font changes, not only the selection. Sizes of 6 pt or less are
-            ' never changed in either direction. For example, 7 pt steps down to 6 pt, and the
-            ' buttons then have no effect. 9.75 pt plus 1 gives 10.75 pt.
+        If (sngSize + sngSizeChange >= 6) Then
+            ' The whole control font changes, not only the selection. It goes no smaller than 6
+            ' pt: 7 pt steps down to 6 pt, which can then only grow. 9.75 pt plus 1 gives 10.75
+            ' pt.
             rtb.Font = New Font(fnt.FontFamily, fnt.Size + sngSizeChange, fnt.Style)
         End If
 
@@ -721,7 +725,8 @@ Public Class frmTextViewer
         Dim fntFont As Font
 
         rtb = rtbTextViewer
-        fntFont = New Font(strFontName, sngSizeInPoints, rtb.SelectionFont.Style)
+        ' A selection of mixed fonts has no SelectionFont; the control's style serves then.
+        fntFont = New Font(strFontName, sngSizeInPoints, If(rtb.SelectionFont, rtb.Font).Style)
 
         rtb.Font = fntFont
 
@@ -751,7 +756,7 @@ Public Class frmTextViewer
         ' above. The implicit conversion reads it back in the same culture.
         sngFontSize = tscboFontSizeInpoints.Text
         rtb = rtbTextViewer
-        fntFont = New Font(tscboFont.Text, sngFontSize, rtb.SelectionFont.Style)
+        fntFont = New Font(tscboFont.Text, sngFontSize, If(rtb.SelectionFont, rtb.Font).Style)
         rtb.Font = fntFont
         ' Save the file savefont name for future font view.
         MyTextViewerFontSize = (rtb.Font.SizeInPoints)
@@ -819,7 +824,7 @@ Public Class frmTextViewer
             dlgFile.SupportMultiDottedExtensions = False
 
             ' Point to all files.
-            dlgFile.FilterIndex = 7
+            dlgFile.FilterIndex = 4
             dlgFile.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
             If m_CurrentDirectory <> "" Then
                 dlgFile.InitialDirectory = m_CurrentDirectory
@@ -831,13 +836,19 @@ Public Class frmTextViewer
             ViewerTimer.Stop()
             If dlgFile.ShowDialog(Me) = DialogResult.OK Then
                 Dim strSelectedFile As String
+                Dim frmViewer As frmTextViewer
 
-                ' Finally, we'll read the file.
+                ' Finally, we'll read the file: the first one chosen here, and each further one
+                ' in a viewer of its own.
                 For Each strSelectedFile In dlgFile.FileNames
-                    ' Each LoadFile replaces the previous contents, so with several files chosen
-                    ' only the last remains. Its name is the one kept.
-                    rtbTextViewer.LoadFile(strSelectedFile, RichTextBoxStreamType.PlainText)
-                    strFilename = strSelectedFile
+                    If strSelectedFile = dlgFile.FileName Then
+                        rtbTextViewer.LoadFile(strSelectedFile, RichTextBoxStreamType.PlainText)
+                        strFilename = strSelectedFile
+                    Else
+                        frmViewer = New frmTextViewer
+                        frmViewer.OpenFile(strSelectedFile)
+                        frmViewer.Show()
+                    End If
                 Next strSelectedFile
             Else
                 ' The timer is started again on both paths, so no tick runs while the modal dialog
@@ -878,8 +889,15 @@ Public Class frmTextViewer
 
         ' Get the rich textbox.
         rtb = rtbTextViewer
-        ' As with Close, the file name is kept, so Save without Save As writes to the last file.
+        ' Changes are offered for saving first, and a cancelled save keeps them.
+        If rtb.Modified AndAlso MsgBox("Do you want to save the changes ?",
+                MsgBoxStyle.YesNo, "File has been changed") = MsgBoxResult.Yes Then
+            SaveFile(m_OpenedFile)
+            If rtb.Modified Then Exit Sub
+        End If
+        ' As with Close, the new text has no file yet, so Save asks for a name.
         rtb.Clear()
+        m_OpenedFile = ""
         rtb = Nothing
     End Sub
 
@@ -981,10 +999,10 @@ Public Class frmTextViewer
             tsbOpen.Enabled = Not m_ReadOnly
             ' Synchronize clip board with mode.
             If (rtbTextViewer.SelectionLength > 0) Then
-                tsmiEditCut.Enabled = m_ReadOnly
-                tsmiEditDelete.Enabled = m_ReadOnly
-                tsbCut.Enabled = m_ReadOnly
-                tsbDelete.Enabled = m_ReadOnly
+                tsmiEditCut.Enabled = Not m_ReadOnly
+                tsmiEditDelete.Enabled = Not m_ReadOnly
+                tsbCut.Enabled = Not m_ReadOnly
+                tsbDelete.Enabled = Not m_ReadOnly
             End If
             SynchPaste()
         End Set
@@ -1280,14 +1298,14 @@ Public Class frmTextViewer
                                             objArray(5), objArray(6), objArray(7), objArray(8), objArray(9),
                                             objArray(10), objArray(11))
 
-                ' The cases stop at UBound 12, that is 13 values. With more values no Case
-                ' matches, strTextToAppend stays "", and only the prefix and the line feeds are
-                ' written.
                 Case 12
                     strTextToAppend = String.Format(strFormatToAppend,
                                             objArray(0), objArray(1), objArray(2), objArray(3), objArray(4),
                                             objArray(5), objArray(6), objArray(7), objArray(8), objArray(9),
                                             objArray(10), objArray(11), objArray(12))
+
+                Case Else
+                    strTextToAppend = String.Format(strFormatToAppend, objArray)
             End Select
             rtbTextViewer.AppendText(strTextToAppend)
         End If

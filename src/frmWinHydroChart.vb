@@ -510,6 +510,7 @@ Public Class frmWinHydroChart
         PageWidth = PageNetPrintWidth
         PageHeight = CSng(PageScaleFactor * PageWidth)
         gr.DrawImage(PageImage, PageLeftMargin, PageTopMargin, PageWidth, PageHeight)
+        PageImage.Dispose()
         pagePrintHeight = PageHeight
         '########################################
         LineY = LineY + pagePrintHeight

@@ -46,20 +46,20 @@ Module modGageStation
         GetGageStationIndex = 0
     End Function
     ''' <summary>
-    ''' Scans SmallStreamGageStations from slot 1 to NumberSmallStreamGageStations - 1 and returns
-    ''' the first slot whose number matches, or 0 otherwise. With a count of 0 or 1 the loop runs
-    ''' zero times and the result is 0.
+    ''' Scans SmallStreamGageStations from slot 0 to NumberSmallStreamGageStations - 1 and returns
+    ''' the first slot whose number matches, or -1 otherwise, as SmallStreamDataIndex does for a
+    ''' station without small-stream data. With a count of 0 the loop runs zero times.
     ''' </summary>
     Public Function GetSmallStreamGageStationIndex(ByVal lngStationNumber As Long) As Integer
         Dim A As Integer
 
-        For A = 1 To NumberSmallStreamGageStations - 1
+        For A = 0 To NumberSmallStreamGageStations - 1
             If lngStationNumber = SmallStreamGageStations(A).StationNumber Then
                 GetSmallStreamGageStationIndex = A
                 Exit Function
             End If
         Next A
-        GetSmallStreamGageStationIndex = 0
+        GetSmallStreamGageStationIndex = -1
 
     End Function
     ''' <summary>
@@ -424,7 +424,7 @@ Module modGageStation
         SetGageStationData(2404000, 1, 277, 43, "Choccolocco Creek near Jenifer", 4950, 7460, 14200, 19400, 26600, 32300, 38300, 44500, 53000, 5100, 7600, 14400, 19700, 26900, 32500, 38300, 44300, 52500)
         SetGageStationData(2404400, 1, 481, 41, "Choccolocco Creek at Jackson Shoals near Lincoln", 7910, 11000, 19700, 27100, 38500, 48600, 60300, 73700, 94400, 8100, 11200, 20000, 27500, 38700, 48200, 59000, 70900, 88500)
         SetGageStationData(2404500, 1, 496, 27, "Choccolocco Creek near Lincoln", 7890, 11300, 20700, 28500, 40100, 50000, 61100, 73400, 91800, 8190, 11600, 21100, 28900, 40200, 49300, 59300, 70000, 85100)
-        SetGageStationData(2425500, 1, 193, 37, "Kelly Creek near Vincent", 5360, 6940, 11200, 14800, 20300, 25100, 30700, 37100, 47100, 5410, 7010, 11400, 15100, 20700, 25400, 30800, 36700, 45600)
+        SetGageStationData(2405500, 1, 193, 37, "Kelly Creek near Vincent", 5360, 6940, 11200, 14800, 20300, 25100, 30700, 37100, 47100, 5410, 7010, 11400, 15100, 20700, 25400, 30800, 36700, 45600)
         SetGageStationData(2406500, 1, 150, 49, "Talladega Creek at Alpine", 3730, 5550, 10800, 15100, 21600, 27100, 33200, 39900, 49700, 3800, 5610, 10800, 15100, 21300, 26400, 32100, 38100, 46700)
         SetGageStationData(2407000, 0, 8392, 45, "Coosa River at Childersburg", 70000, 84900, 110000, 124000, 139000, 149000, 157000, 165000, 174000)
         SetGageStationData(2407500, 1, 96.5, 21, "Yellowleaf Creek near Wilsonville", 1920, 2840, 6180, 9720, 16400, 23400, 32700, 44900, 67100, 2100, 3050, 6510, 10000, 16000, 21500, 28400, 36400, 49300)

@@ -121,13 +121,14 @@ Module modMisc
     Public Sub DisplayFormCoordinate(ByRef MyLabel As Label, ByVal intX As Integer, ByVal intY As Integer)
     End Sub
     ''' <summary>
-    ''' Spins the calling thread until Timer reaches the target, so no window messages are processed
-    ''' during the wait.
+    ''' Spins the calling thread until the clock reaches the target, so no window messages are
+    ''' processed during the wait. The clock counts seconds in ticks, which, unlike Timer, do not go
+    ''' back to 0 at midnight.
     ''' </summary>
     Public Sub Sleep(ByVal Seconds As Single)
         Dim SngTime As Double
-        SngTime = DateAndTime.Timer + Seconds
-        Do Until DateAndTime.Timer >= SngTime
+        SngTime = Date.UtcNow.Ticks / TimeSpan.TicksPerSecond + Seconds
+        Do Until Date.UtcNow.Ticks / TimeSpan.TicksPerSecond >= SngTime
         Loop
     End Sub
     ''' <summary>
@@ -144,6 +145,8 @@ Module modMisc
                     .StartInfo.FileName = strFilename
                     .Start()
                 End With
+                ' The started program runs on; only the handle to it is released.
+                fTest.Dispose()
                 OpenSystemFile = True
             Catch excError As Exception
                 MsgBox("Unable to open " & strFilename)
@@ -321,6 +324,7 @@ Module modMisc
             New Rectangle(dx, dy, wid, hgt),
             GraphicsUnit.Pixel)
         gr_small.Dispose()
+        bm_all.Dispose()
 
         ' Return the result.
         Return bm_small

@@ -680,9 +680,9 @@ Public Module modPrinting
                             Exit Sub
                         Else
                             ' Only the text before the form feed is measured and printed on this
-                            ' line.
+                            ' line. The next pass starts at the form feed, which ends the page.
                             strTextFromLine = Mid(strTextFromLine, 1, intPageBreakCharPosition - 1)
-                            CharsToPosition = CharsFromPosition + intPageBreakCharPosition - 1
+                            CharsToPosition = CharsFromPosition + intPageBreakCharPosition - 2
                         End If
                     End If
                 End If
@@ -864,6 +864,10 @@ Public Module modPrinting
             PrepareHeaderFooterText(.FooterTextRight, strArrayFooterRight)
 
             ' The fonts must exist before the dry run below, because PrintPage measures with them.
+            ' The last job's fonts are released first.
+            If PrinterMainBodyFont IsNot Nothing Then PrinterMainBodyFont.Dispose()
+            If PrinterHeaderFont IsNot Nothing Then PrinterHeaderFont.Dispose()
+            If PrinterFooterFont IsNot Nothing Then PrinterFooterFont.Dispose()
             PrinterMainBodyFont = New Font(.MainBodyFontName, .MainBodyFontSize, .MainBodyFontStyle)
             PrinterHeaderFont = New Font(.HeaderFontName, .HeaderFontSize, .HeaderFontStyle)
             PrinterFooterFont = New Font(.FooterFontName, .FooterFontSize, .FooterFontStyle)

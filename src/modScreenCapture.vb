@@ -24,15 +24,15 @@ Module modScreenCapture
 
 
     ''' <summary>
-    ''' Omitted arguments capture the whole primary screen from its origin. Any argument equal to
-    ''' VariantType.Null counts as omitted.
+    ''' Omitted arguments capture the whole primary screen from its origin. A width or height of 0
+    ''' counts as omitted.
     ''' </summary>
-    Public Function GetScreenRectangleImage(Optional ByVal intSourceX As VariantType = VariantType.Null, Optional ByVal intSourceY As VariantType = VariantType.Null, _
-                                       Optional ByVal intSourceWidth As VariantType = VariantType.Null, Optional ByVal intSourceHeight As VariantType = VariantType.Null) As Bitmap
-        Dim intX As Integer = CInt(IIf(intSourceX = VariantType.Null, 0, intSourceX))
-        Dim intY As Integer = CInt(IIf(intSourceY = VariantType.Null, 0, intSourceY))
-        Dim intW As Integer = CInt(IIf(intSourceWidth = VariantType.Null, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width, intSourceWidth))
-        Dim intH As Integer = CInt(IIf(intSourceHeight = VariantType.Null, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height, intSourceHeight))
+    Public Function GetScreenRectangleImage(Optional ByVal intSourceX As Integer = 0, Optional ByVal intSourceY As Integer = 0, _
+                                       Optional ByVal intSourceWidth As Integer = 0, Optional ByVal intSourceHeight As Integer = 0) As Bitmap
+        Dim intX As Integer = intSourceX
+        Dim intY As Integer = intSourceY
+        Dim intW As Integer = CInt(IIf(intSourceWidth = 0, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width, intSourceWidth))
+        Dim intH As Integer = CInt(IIf(intSourceHeight = 0, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height, intSourceHeight))
 
         ' Clips to the primary screen. Example: width 1920, X 1800, W 300 gives W 120.
         If intX + intW > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Then

@@ -15,6 +15,10 @@ Public Class MapRuleTests
         Assert.False(IsDgnPointInState(10, 100))
         Assert.Equal(-1, Map2Year5Minute.GetIntensity(10, 100, False))
         Assert.Equal(0, New clsPrecipitationMap("Empty", Nothing).GetIntensity(84, 100, False))
+        ' A single line has no neighbour: its own intensity holds.
+        Dim clsOneLine As New clsPrecipitationMap("One line", Nothing)
+        clsOneLine.AddContourLine(0.5).DGNPoints(28, 147, 84, 143, 144, 139)
+        Assert.Equal(0.5, clsOneLine.GetIntensity(84, 100, False))
     End Sub
 
     <Fact>

@@ -83,6 +83,16 @@ Public Class ModuleRuleTests
         clsBox.SaveValueToRegistry("HydroTests", "Rules", "Double")
         clsBox.Value = 5
         Assert.Equal(10, clsBox.GetValueFromRegistry("HydroTests", "Rules", "Double"))
+
+        ' The minus key is taken only where negative values are allowed.
+        Dim kpeMinus As New KeyPressEventArgs("-"c)
+        RaiseEvent_(txtBox, "OnKeyPress", kpeMinus)
+        Assert.True(kpeMinus.Handled)
+        Dim txtNegative As New TextBox
+        Dim clsNegative As New clsDoubleTextBox(Nothing, txtNegative)
+        kpeMinus = New KeyPressEventArgs("-"c)
+        RaiseEvent_(txtNegative, "OnKeyPress", kpeMinus)
+        Assert.False(kpeMinus.Handled)
     End Sub
 
     <Fact>
@@ -118,6 +128,16 @@ Public Class ModuleRuleTests
         clsText.SaveValueToRegistry("HydroTests", "Rules", "String")
         clsText.Text = "Other"
         Assert.Equal("Lee", clsText.GetValueFromRegistry("HydroTests", "Rules", "String"))
+        Assert.Equal("     Lee", clsText.PrintString(8, 1))
+        Assert.Equal("Lee     ", clsText.PrintString(8))
+
+        ' A handler that cancels the typed value keeps the one before.
+        AddHandler clsText.ValueChanged, Sub(strNew As String, ByRef blnCancel As Boolean) blnCancel = (strNew = "Bad")
+        RaiseEvent_(txtBox, "OnGotFocus", EventArgs.Empty)
+        txtBox.Text = "Bad"
+        RaiseEvent_(txtBox, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal("Lee", clsText.Value)
+        Assert.Equal("Lee", txtBox.Text)
     End Sub
 
     <Fact>
@@ -130,10 +150,22 @@ Public Class ModuleRuleTests
         Assert.Equal(0, GageStations(8).SmallStreamDataIndex)
         Assert.Equal(8, SmallStreamGageStations(0).GageStationIndex)
         Assert.Equal(1, GetSmallStreamGageStationIndex(2343700))
+        Assert.Equal(0, GetSmallStreamGageStationIndex(2342200))
+        Assert.Equal(-1, GetSmallStreamGageStationIndex(9999999))
+        ' Kelly Creek's record goes to its own station, not to Cedar Creek's.
+        Assert.Equal("Kelly Creek near Vincent", GageStations(GetGageStationIndex(2405500)).StationName)
         ' A small-stream record whose number the main table lacks has no link back.
         Assert.Equal(0, SmallStreamGageStations(3).GageStationIndex)
         Assert.False(GageStations(1).HasLogPearsonDischarge())
         Assert.True(GageStations(5).HasLogPearsonDischarge() And GageStations(5).HasWeightedAverageDischarge())
         Assert.Equal(15600, GageStations(5).LogPearsonDischargeYear100)
+
+        ' Discharges set by index count as data, as those set by name do.
+        For Each objStation As Object In New Object() {New clsGageStation(1), New clsSmallStreamGageStation(1)}
+            objStation.LogPearsonDischarge(3, 100)
+            Assert.True(objStation.HasLogPearsonDischarge())
+            objStation.WeightedAverageDischarge(3, 100)
+            Assert.True(objStation.HasWeightedAverageDischarge())
+        Next
     End Sub
 End Class

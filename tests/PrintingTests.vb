@@ -102,6 +102,8 @@ Public Class PrintingTests
         ' The page break ends page 1; the one-character last line, with no line break after it, is
         ' all of page 2.
         Assert.Equal(2, PrintedPages("Line 1" & vbCrLf & vbFormFeed & "X"))
+        ' So does a page break inside a line.
+        Assert.Equal(2, PrintedPages("Line 1" & vbFormFeed & "X"))
         GlobalPageSetup.IgnorePageBreaks = True
         Assert.Equal(1, PrintedPages("Line 1" & vbCrLf & vbFormFeed & "X"))
     End Sub
@@ -162,5 +164,25 @@ Public Class PrintingTests
         frmSecond.Show()
         Assert.Equal("Courier New", frmSecond.tscboFont.Text)
         Assert.Equal(frmViewer.rtbTextViewer.Font.Name, frmSecond.rtbTextViewer.Font.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ViewerLeavesTheOpenedFileOnNewOrCloseAndAsksBeforeLosingText()
+        Dim strIn As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(strIn, "kept")
+        ' Close and New leave no file behind, so a later Save asks for a name.
+        frmViewer.OpenFile(strIn)
+        frmViewer.tsmiFileClose.PerformClick()
+        Assert.Equal("", frmViewer.ViewFile)
+        frmViewer.OpenFile(strIn)
+        frmViewer.rtbTextViewer.Modified = True
+        Assert.NotEqual("", AnswerMessageBox(Sub() frmViewer.tsmiFileNew.PerformClick()))
+        Assert.Equal("", frmViewer.ViewFile)
+        ' A close whose question is cancelled keeps the viewer open with its changed text.
+        frmViewer.rtbTextViewer.Text = "unsaved"
+        frmViewer.rtbTextViewer.Modified = True
+        AnswerMessageBox(Sub() frmViewer.Close())
+        Assert.True(frmViewer.Visible)
+        Assert.Equal("unsaved", frmViewer.rtbTextViewer.Text)
     End Sub
 End Class
