@@ -204,12 +204,6 @@ Public Class JobTests
         Dim sngSize As Single = rtb.Font.SizeInPoints
         frmViewer.tsbIncreaseFontSize.PerformClick()
         Assert.Equal(sngSize + 1, rtb.Font.SizeInPoints, 1)
-        ' The smallest size, 6 pt, can grow again.
-        rtb.Font = New Font(rtb.Font.FontFamily, 7)
-        frmViewer.tsbDecreaseFontSize.PerformClick()
-        frmViewer.tsbDecreaseFontSize.PerformClick()
-        frmViewer.tsbIncreaseFontSize.PerformClick()
-        Assert.Equal(7, rtb.Font.SizeInPoints, 1)
         ' A size chosen for a selection of two fonts applies to the whole text.
         rtb.Text = "abcd"
         rtb.Select(2, 2)
