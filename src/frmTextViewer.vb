@@ -405,6 +405,7 @@ Public Class frmTextViewer
     ' ============================================================================
     Private Sub FileClose_Event(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles tsmiFileClose.Click
+        If Not AskToSaveChanges() Then Exit Sub
         ' The file is closed too, so a later Save asks for a name.
         rtbTextViewer.Clear()
         m_OpenedFile = ""
@@ -416,7 +417,7 @@ Public Class frmTextViewer
     ' ============================================================================
     Private Sub FileOpen_Event(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles tsmiFileOpen.Click, tsbOpen.Click
-        OpenFile()
+        If AskToSaveChanges() Then OpenFile()
     End Sub
 
     ' ============================================================================
@@ -884,17 +885,25 @@ Public Class frmTextViewer
 
     End Function
 
+    ''' <summary>
+    ''' Offers changed text for saving before New, Open or Close replaces it. False when the save
+    ''' dialog was cancelled, so the text must stay.
+    ''' </summary>
+    Private Function AskToSaveChanges() As Boolean
+        If rtbTextViewer.Modified AndAlso MsgBox("Do you want to save the changes ?",
+                MsgBoxStyle.YesNo, "File has been changed") = MsgBoxResult.Yes Then
+            SaveFile(m_OpenedFile)
+            Return Not rtbTextViewer.Modified
+        End If
+        Return True
+    End Function
+
     Sub NewDocument()
         Dim rtb As System.Windows.Forms.RichTextBox
 
+        If Not AskToSaveChanges() Then Exit Sub
         ' Get the rich textbox.
         rtb = rtbTextViewer
-        ' Changes are offered for saving first, and a cancelled save keeps them.
-        If rtb.Modified AndAlso MsgBox("Do you want to save the changes ?",
-                MsgBoxStyle.YesNo, "File has been changed") = MsgBoxResult.Yes Then
-            SaveFile(m_OpenedFile)
-            If rtb.Modified Then Exit Sub
-        End If
         ' As with Close, the new text has no file yet, so Save asks for a name.
         rtb.Clear()
         m_OpenedFile = ""
