@@ -383,7 +383,6 @@ Public Class clsContourLine
         ' Sine() is 0, an offset of (3, 4) gives along 3 and normal 4.
         Dim intClosestPoint As Integer
         Dim intLastPoint As Integer
-        Dim dblOffIsBelow As Boolean
         Dim dblNormal As Double, dblAlong As Double
         Dim intPt As Integer
         '------------------------------------------------------------------------
@@ -416,7 +415,6 @@ Public Class clsContourLine
         'get the normal and along distances from the closest
         'point to the off point
         PointRelativeToContourPoint(intClosestPoint, dblOffX, dblOffY, dblNormal, dblAlong)
-        dblOffIsBelow = False
 
         'return the other closest point and the angle follow the closest line
         intPoint = intClosestPoint

@@ -206,7 +206,7 @@ Public Class clsGageStation
             ' For example, setting 0 makes the getter return 0, while setting -5 makes it
             ' return -1. Setting HasSmallStreamData to True directly keeps whatever index was
             ' stored before.
-            HasSmallStreamData = IIf(m_intSmallStreamDataIndex >= 0, True, False)
+            HasSmallStreamData = (m_intSmallStreamDataIndex >= 0)
         End Set
     End Property
 

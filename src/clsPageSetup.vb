@@ -53,14 +53,11 @@ Public Class clsPageSetup
     End Function
     ''' <summary>
     ''' Parses as an integer only, so a stored "10.5" or an empty string yields 0, not regDefault.
-    ''' The step through Double does not change the value.
     ''' </summary>
     Private Function GetRegistrySetting(ByVal strKey As String, ByVal regDefault As Integer) As Integer
         Dim intResult As Integer
-        Dim dblResult As Double
         Dim blnSuccess As Boolean = Integer.TryParse(GetSetting(myRegistryApplication, myRegistrySection, strKey, regDefault.ToString), intResult)
-        dblResult = CInt(intResult)
-        Return CInt(IIf(blnSuccess, dblResult, 0))
+        Return CInt(IIf(blnSuccess, intResult, 0))
     End Function
     ''' <summary>
     ''' Boolean.TryParse accepts "True" or "False" in any letter case, which matches what
@@ -179,8 +176,8 @@ Public Class clsPageSetup
         '
         'HEADER
         '
-        HeaderInclude = CBool(GetRegistrySetting(PageSetupKey_HeaderInclude, False))
-        HeaderDrawLineSeparator = CBool(GetRegistrySetting(PageSetupKey_HeaderLineSeparator, False))
+        HeaderInclude = GetRegistrySetting(PageSetupKey_HeaderInclude, False)
+        HeaderDrawLineSeparator = GetRegistrySetting(PageSetupKey_HeaderLineSeparator, False)
         HeaderTextLeft = GetRegistrySetting(PageSetupKey_HeaderTextLeft, "")
         HeaderTextCenter = GetRegistrySetting(PageSetupKey_HeaderTextCenter, "")
         HeaderTextRight = GetRegistrySetting(PageSetupKey_HeaderTextRight, "")
@@ -196,10 +193,10 @@ Public Class clsPageSetup
         '
         'OPTIONS
         '
-        PrintLineNumbers = CBool(GetRegistrySetting(PageSetupKey_PrintLineNumbers, False))
-        IgnorePageBreaks = CBool(GetRegistrySetting(PageSetupKey_IgnorePageBreaks, False))
-        WordWrap = CBool(GetRegistrySetting(PageSetupKey_WordWrap, False))
-        Landscape = CBool(GetRegistrySetting(PageSetupKey_LandscapeOrientation, False))
+        PrintLineNumbers = GetRegistrySetting(PageSetupKey_PrintLineNumbers, False)
+        IgnorePageBreaks = GetRegistrySetting(PageSetupKey_IgnorePageBreaks, False)
+        WordWrap = GetRegistrySetting(PageSetupKey_WordWrap, False)
+        Landscape = GetRegistrySetting(PageSetupKey_LandscapeOrientation, False)
         EnteredUsername = GetRegistrySetting(PageSetupKey_User, "")
 
         '

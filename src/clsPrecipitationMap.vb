@@ -25,11 +25,8 @@ Public Class clsPrecipitationMap
     ''' The array holds indices 0 to 50, so at most 51 lines can be added.
     ''' </summary>
     Public Function AddContourLine(ByVal dblIntensity As Double) As clsContourLine
-        Dim clsTemp As New clsContourLine(dblIntensity)
-
-        m_Contours(m_intNumberOfContourLines) = clsTemp
+        m_Contours(m_intNumberOfContourLines) = New clsContourLine(dblIntensity)
         m_intNumberOfContourLines = m_intNumberOfContourLines + 1
-        clsTemp = Nothing
         Return m_Contours(m_intNumberOfContourLines - 1)
     End Function
 

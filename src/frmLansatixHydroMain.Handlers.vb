@@ -22,7 +22,7 @@ Partial Public Class frmLansatixHydroMain
         dblDrainageAreaLow = 0
         dblDrainageAreaHigh = 0
 
-        If SiteLocation.SelectedItemIndex = 1 Then
+        If SiteLocation.SelectedItemIndex = URBAN_SITE_INDEX Then
             dblDrainageAreaLow = RalroLorMain.dblFloodDepthUrbanAreaLimits(0)
             dblDrainageAreaHigh = RalroLorMain.dblFloodDepthUrbanAreaLimits(1)
         Else
@@ -48,7 +48,7 @@ Partial Public Class frmLansatixHydroMain
         ' Index 4 is the custom factor. Only then is txtRmTcFactor shown. It also falls outside
         ' the Select below, so RmTcFactor keeps its previous value. Indexes 0 to 3 always
         ' overwrite whatever was there.
-        OtherCustomFactor = CBool(IIf(RmTcFactorType.SelectedItemIndex = 4, True, False))
+        OtherCustomFactor = (RmTcFactorType.SelectedItemIndex = 4)
 
         Me.txtRmTcFactor.Visible = OtherCustomFactor
         Select Case RmTcFactorType.SelectedItemIndex
@@ -172,7 +172,7 @@ Partial Public Class frmLansatixHydroMain
                 'RuralSmallStream and UrbanSite are mutually exclusive items
                 'urban always takes preference
                 If IsRuralSmallStream() Then
-                    Me.UsgsHydrologicArea.SelectedItemIndex = 0
+                    Me.UsgsHydrologicArea.SelectedItemIndex = HYDROLOGICAREA1_INDEX
                 End If
             End If
             Me.lblUsgsHydrologicAreaLimits.Text = DoubleToPrintString(LowArea, "0.00", 0, 1) + " < " + "Drainage Area" + " < " + DoubleToPrintString(HighArea, "0.00", 0, 1)
@@ -350,11 +350,11 @@ Partial Public Class frmLansatixHydroMain
     Public Function IsUrbanSite() As Boolean
         ' SiteLocation index 0 is rural and 1 is urban. With no selection, IsRuralSite and
         ' IsUrbanSite are both False.
-        IsUrbanSite = CBool(IIf(Me.SiteLocation.SelectedItemIndex = 1, True, False))
+        IsUrbanSite = (Me.SiteLocation.SelectedItemIndex = URBAN_SITE_INDEX)
     End Function
 
     Public Function IsRuralSite() As Boolean
-        IsRuralSite = CBool(IIf(Me.SiteLocation.SelectedItemIndex = 0, True, False))
+        IsRuralSite = (Me.SiteLocation.SelectedItemIndex = RURAL_SITE_INDEX)
 
     End Function
 
@@ -365,15 +365,15 @@ Partial Public Class frmLansatixHydroMain
     Public Function IsRuralSmallStream() As Boolean
         ' Region index 4 is the rural small stream region. Other code treats it as exclusive with
         ' an urban site.
-        IsRuralSmallStream = CBool(IIf(Me.UsgsHydrologicArea.SelectedItemIndex = 4, True, False))
+        IsRuralSmallStream = (Me.UsgsHydrologicArea.SelectedItemIndex = RURALSMALLSTREAM_INDEX)
     End Function
 
     Public Function IsNorthOfFallLine() As Boolean
-        IsNorthOfFallLine = CBool(IIf(Me.FallLineLocation.SelectedItemIndex = 0, True, False))
+        IsNorthOfFallLine = (Me.FallLineLocation.SelectedItemIndex = NORTH_OF_FALLLINE_INDEX)
     End Function
 
     Public Function IsSouthOfFallLine() As Boolean
-        IsSouthOfFallLine = CBool(IIf(Me.FallLineLocation.SelectedItemIndex = 1, True, False))
+        IsSouthOfFallLine = (Me.FallLineLocation.SelectedItemIndex = SOUTH_OF_FALLLINE_INDEX)
 
     End Function
 
@@ -384,7 +384,7 @@ Partial Public Class frmLansatixHydroMain
         'Make the Site as Rural if its a Rural Small Stream
         If (IsRuralSmallStream()) Then
             ' Picking the small stream region forces a rural site. Here the region choice wins.
-            Me.SiteLocation.SelectedItemIndex = 0
+            Me.SiteLocation.SelectedItemIndex = RURAL_SITE_INDEX
         End If
         Call SynchFloodDepthArea()
         ' Called after the site is forced, so the limits and visibility reflect the corrected
@@ -399,7 +399,7 @@ Partial Public Class frmLansatixHydroMain
         If IsUrbanSite() And IsRuralSmallStream() Then
             ' Choosing urban while the small stream region is set resets the region to index 0.
             ' Here the site choice wins.
-            Me.UsgsHydrologicArea.SelectedItemIndex = 0
+            Me.UsgsHydrologicArea.SelectedItemIndex = HYDROLOGICAREA1_INDEX
         End If
         ' The exclusion is settled first, so SynchSite and the flood depth recompute see a
         ' consistent site and region.

@@ -395,7 +395,7 @@ Public Class frmTextViewer
         Handles tsmiFile.Click
         ' Print is enabled only when there is text. The state is set again each time the File menu
         ' is clicked.
-        tsmiFilePrint.Enabled = IIf(rtbTextViewer.Text.Length > 0, True, False)
+        tsmiFilePrint.Enabled = (rtbTextViewer.Text.Length > 0)
 
     End Sub
 
@@ -483,7 +483,7 @@ Public Class frmTextViewer
     Handles tsmiEdit.Click
         Dim blnHasSelection As Boolean
 
-        blnHasSelection = IIf(rtbTextViewer.SelectionLength > 0, True, False)
+        blnHasSelection = (rtbTextViewer.SelectionLength > 0)
         tsmiEditCopy.Enabled = blnHasSelection
         ' In read-only mode Cut and Delete are not touched here and keep whatever state they had.
         If (Not m_ReadOnly) Then
@@ -591,7 +591,7 @@ Public Class frmTextViewer
         ' Change the copy and edit mode.
         Dim blnHasSelection As Boolean
 
-        blnHasSelection = IIf(rtbTextViewer.SelectionLength > 0, True, False)
+        blnHasSelection = (rtbTextViewer.SelectionLength > 0)
 
         tsbCopy.Enabled = blnHasSelection
         tsmiEditCopy.Enabled = blnHasSelection
@@ -606,7 +606,7 @@ Public Class frmTextViewer
         End If
 
         ' Now see if we need to print.
-        blnHasSelection = IIf(rtbTextViewer.TextLength > 0, True, False)
+        blnHasSelection = (rtbTextViewer.TextLength > 0)
         tsbPrint.Enabled = blnHasSelection
         tsmiFilePrint.Enabled = blnHasSelection
 

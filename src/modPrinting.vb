@@ -159,7 +159,7 @@ Public Module modPrinting
             .AllowPrintToFile = False
             .AllowSomePages = True
             ' The selection option is offered only when text is selected.
-            .AllowSelection = IIf(GlobalPrintingFromTextbox.SelectionLength > 0, True, False)
+            .AllowSelection = (GlobalPrintingFromTextbox.SelectionLength > 0)
             With .PrinterSettings
                 .PrintRange = PrintRange.AllPages
                 .ToPage = 1
@@ -345,7 +345,7 @@ Public Module modPrinting
     ''' as well. All other texts are expanded once in BeginPrint.
     ''' </summary>
     Private Function UpdateTextOnNewPage(ByVal strText As String) As Boolean
-        Dim blnUpdate As Boolean = IIf(InStr(strText, "&p", CompareMethod.Text) > 0 Or InStr(strText, "&t", CompareMethod.Binary) > 0 Or InStr(strText, "&T", CompareMethod.Binary) > 0, True, False)
+        Dim blnUpdate As Boolean = (InStr(strText, "&p", CompareMethod.Text) > 0 Or InStr(strText, "&t", CompareMethod.Binary) > 0 Or InStr(strText, "&T", CompareMethod.Binary) > 0)
         Return blnUpdate
     End Function
 
