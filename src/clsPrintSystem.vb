@@ -9,7 +9,7 @@ Public Class clsPrintSystem
 
 #End Region
 
-#Region "Public Enumarations"
+#Region "Public Enumerations"
 
 #End Region
 

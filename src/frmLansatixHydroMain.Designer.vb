@@ -85,7 +85,7 @@ Partial Class frmLansatixHydroMain
         Me.lblUsgsGage5YearDischarge = New System.Windows.Forms.Label()
         Me.txtUsgsGageDischarge2Year = New System.Windows.Forms.TextBox()
         Me.lblUsgsGage2YearDischarge = New System.Windows.Forms.Label()
-        Me.lblUsgsGageDischages = New System.Windows.Forms.Label()
+        Me.lblUsgsGageDischarges = New System.Windows.Forms.Label()
         Me.txtUsgsGageDrainageArea = New System.Windows.Forms.TextBox()
         Me.lblUsgsGageDrainageArea = New System.Windows.Forms.Label()
         Me.lblGageSite = New System.Windows.Forms.Label()
@@ -667,7 +667,7 @@ Partial Class frmLansatixHydroMain
         Me.tpUSGSRegressionEquations.Controls.Add(Me.lblUsgsGage5YearDischarge)
         Me.tpUSGSRegressionEquations.Controls.Add(Me.txtUsgsGageDischarge2Year)
         Me.tpUSGSRegressionEquations.Controls.Add(Me.lblUsgsGage2YearDischarge)
-        Me.tpUSGSRegressionEquations.Controls.Add(Me.lblUsgsGageDischages)
+        Me.tpUSGSRegressionEquations.Controls.Add(Me.lblUsgsGageDischarges)
         Me.tpUSGSRegressionEquations.Controls.Add(Me.txtUsgsGageDrainageArea)
         Me.tpUSGSRegressionEquations.Controls.Add(Me.lblUsgsGageDrainageArea)
         Me.tpUSGSRegressionEquations.Controls.Add(Me.lblGageSite)
@@ -900,14 +900,14 @@ Partial Class frmLansatixHydroMain
         Me.lblUsgsGage2YearDischarge.Text = "2-Year"
         Me.lblUsgsGage2YearDischarge.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
-        'lblUsgsGageDischages
+        'lblUsgsGageDischarges
         '
-        Me.lblUsgsGageDischages.Location = New System.Drawing.Point(298, 77)
-        Me.lblUsgsGageDischages.Name = "lblUsgsGageDischages"
-        Me.lblUsgsGageDischages.Size = New System.Drawing.Size(148, 16)
-        Me.lblUsgsGageDischages.TabIndex = 13
-        Me.lblUsgsGageDischages.Text = "Flood Discharges (cfs)"
-        Me.lblUsgsGageDischages.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lblUsgsGageDischarges.Location = New System.Drawing.Point(298, 77)
+        Me.lblUsgsGageDischarges.Name = "lblUsgsGageDischarges"
+        Me.lblUsgsGageDischarges.Size = New System.Drawing.Size(148, 16)
+        Me.lblUsgsGageDischarges.TabIndex = 13
+        Me.lblUsgsGageDischarges.Text = "Flood Discharges (cfs)"
+        Me.lblUsgsGageDischarges.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'txtUsgsGageDrainageArea
         '

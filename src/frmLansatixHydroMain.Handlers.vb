@@ -91,7 +91,7 @@ Partial Public Class frmLansatixHydroMain
         Me.lblUsgsGageDrainageArea.Visible = blnUSGSItemsEnabled
         Me.txtUsgsGageDrainageArea.Visible = blnUSGSItemsEnabled
 
-        Me.lblUsgsGageDischages.Visible = blnUSGSItemsEnabled
+        Me.lblUsgsGageDischarges.Visible = blnUSGSItemsEnabled
 
         ''changed on 8-10-2009                      
         'dont show the 1.5 year discharge for rural small streams

@@ -65,7 +65,7 @@ Partial Class frmLansatixHydroMain
     Friend WithEvents lblGageSite As System.Windows.Forms.Label
     Friend WithEvents chkUSGSUseWeightedDischarges As System.Windows.Forms.CheckBox
     Friend WithEvents lblUsgsGage2YearDischarge As System.Windows.Forms.Label
-    Friend WithEvents lblUsgsGageDischages As System.Windows.Forms.Label
+    Friend WithEvents lblUsgsGageDischarges As System.Windows.Forms.Label
     Friend WithEvents txtUsgsGageDrainageArea As System.Windows.Forms.TextBox
     Friend WithEvents txtUsgsGageDischarge2Year As System.Windows.Forms.TextBox
     Friend WithEvents txtUsgsGageDischarge500Year As System.Windows.Forms.TextBox

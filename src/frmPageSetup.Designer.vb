@@ -52,7 +52,7 @@ Partial Class frmPageSetup
         Me.chkPrintLineNumbers = New System.Windows.Forms.CheckBox()
         Me.chkWordWrap = New System.Windows.Forms.CheckBox()
         Me.chkLandscape = New System.Windows.Forms.CheckBox()
-        Me.chkIngnorePageBreaks = New System.Windows.Forms.CheckBox()
+        Me.chkIgnorePageBreaks = New System.Windows.Forms.CheckBox()
         Me.btnOkay = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.dlgPageSetupFont = New System.Windows.Forms.FontDialog()
@@ -381,14 +381,14 @@ Partial Class frmPageSetup
         Me.chkLandscape.Text = "Landscape"
         Me.chkLandscape.UseVisualStyleBackColor = True
         '
-        'chkIngnorePageBreaks
+        'chkIgnorePageBreaks
         '
-        Me.chkIngnorePageBreaks.Location = New System.Drawing.Point(48, 336)
-        Me.chkIngnorePageBreaks.Name = "chkIngnorePageBreaks"
-        Me.chkIngnorePageBreaks.Size = New System.Drawing.Size(132, 20)
-        Me.chkIngnorePageBreaks.TabIndex = 6
-        Me.chkIngnorePageBreaks.Text = "Ignore Page Breaks"
-        Me.chkIngnorePageBreaks.UseVisualStyleBackColor = True
+        Me.chkIgnorePageBreaks.Location = New System.Drawing.Point(48, 336)
+        Me.chkIgnorePageBreaks.Name = "chkIgnorePageBreaks"
+        Me.chkIgnorePageBreaks.Size = New System.Drawing.Size(132, 20)
+        Me.chkIgnorePageBreaks.TabIndex = 6
+        Me.chkIgnorePageBreaks.Text = "Ignore Page Breaks"
+        Me.chkIgnorePageBreaks.UseVisualStyleBackColor = True
         '
         'btnOkay
         '
@@ -475,7 +475,7 @@ Partial Class frmPageSetup
         Me.Controls.Add(Me.btnBodyFont)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOkay)
-        Me.Controls.Add(Me.chkIngnorePageBreaks)
+        Me.Controls.Add(Me.chkIgnorePageBreaks)
         Me.Controls.Add(Me.chkLandscape)
         Me.Controls.Add(Me.chkWordWrap)
         Me.Controls.Add(Me.chkPrintLineNumbers)
@@ -520,7 +520,7 @@ Partial Class frmPageSetup
     Friend WithEvents chkPrintLineNumbers As System.Windows.Forms.CheckBox
     Friend WithEvents chkWordWrap As System.Windows.Forms.CheckBox
     Friend WithEvents chkLandscape As System.Windows.Forms.CheckBox
-    Friend WithEvents chkIngnorePageBreaks As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIgnorePageBreaks As System.Windows.Forms.CheckBox
     Friend WithEvents txtMarginTop As System.Windows.Forms.TextBox
     Friend WithEvents txtMarginRight As System.Windows.Forms.TextBox
     Friend WithEvents txtMarginBottom As System.Windows.Forms.TextBox

@@ -96,10 +96,10 @@ Public Class frmPageSetup
 
     Public Property IgnorePageBreaks() As Boolean
         Get
-            Return chkIngnorePageBreaks.Checked
+            Return chkIgnorePageBreaks.Checked
         End Get
         Set(ByVal value As Boolean)
-            chkIngnorePageBreaks.Checked = value
+            chkIgnorePageBreaks.Checked = value
         End Set
     End Property
 
@@ -307,8 +307,7 @@ Public Class frmPageSetup
             ' The one FontDialog is shared by all three buttons, so each handler resets the
             ' options and the starting font. New Font takes the size in points by default, which
             ' matches SizeInPoints read back below.
-            Dim initfont As Font = New Font(HeaderPrintFontName, HeaderPrintFontSize, HeaderPrintFontStyle)
-            .Font = initfont
+            .Font = New Font(HeaderPrintFontName, HeaderPrintFontSize, HeaderPrintFontStyle)
 
             ' On Cancel, the stored name, size and style stay unchanged.
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -330,8 +329,7 @@ Public Class frmPageSetup
             .AllowVerticalFonts = False
             .ScriptsOnly = True
 
-            Dim initfont As Font = New Font(MainBodyPrintFontName, MainBodyPrintFontSize, MainBodyPrintFontStyle)
-            .Font = initfont
+            .Font = New Font(MainBodyPrintFontName, MainBodyPrintFontSize, MainBodyPrintFontStyle)
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 With .Font
@@ -352,8 +350,7 @@ Public Class frmPageSetup
             .AllowVerticalFonts = False
             .ScriptsOnly = True
 
-            Dim initfont As Font = New Font(FooterPrintFontName, FooterPrintFontSize, FooterPrintFontStyle)
-            .Font = initfont
+            .Font = New Font(FooterPrintFontName, FooterPrintFontSize, FooterPrintFontStyle)
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 With .Font

@@ -433,7 +433,7 @@ Public Class frmTextViewer
     ' FileSaveAs_Event
     '   - Saves the current information file with a new name.
     ' ============================================================================
-    Private Sub FileSavsAs_Event(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub FileSaveAs_Event(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles tsmiFileSaveAs.Click
         ' Passing "" keeps the current name, and the dialog offers it as the default.
         SaveFile(, True)

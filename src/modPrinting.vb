@@ -842,8 +842,8 @@ Public Module modPrinting
         With GlobalPageSetup
             PrintingLineNumbers = .PrintLineNumbers
             If PrintingLineNumbers Then
-                Dim nLenthFormatString As Integer = Len(CStr(GlobalPrintingFromTextbox.Lines.Length))
-                PrintLineNumbersFormat = StrDup(nLenthFormatString, "0") & ": "
+                Dim intLengthFormatString As Integer = Len(CStr(GlobalPrintingFromTextbox.Lines.Length))
+                PrintLineNumbersFormat = StrDup(intLengthFormatString, "0") & ": "
             Else
                 PrintLineNumbersFormat = ""
             End If
