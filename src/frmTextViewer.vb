@@ -223,7 +223,7 @@ Public Class frmTextViewer
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, tsslStatus.MouseUp,
         tsslPosition.MouseUp, tsslNumLock.MouseUp, tsslTime.MouseUp,
         tsslInsertOverstrike.MouseUp, tsslDate.MouseUp, tsslCapsLock.MouseUp,
-        ViewerToolStrip.MouseUp, ViewerToolStrip.MouseUp, ViewerMenuStrip.MouseUp
+        ViewerToolStrip.MouseUp, ViewerMenuStrip.MouseUp
         If IsMouseMoving Then
             IsMouseMoving = False
             ReleaseCapture()
@@ -236,7 +236,7 @@ Public Class frmTextViewer
     Private Declare Function SendMessage Lib "user32.dll" Alias "SendMessageA" _
         (ByVal hwnd As Int32, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
 
-    Private Const WM_NCLBUTTONDOWN As Long = &HA1S
+    Private Const WM_NCLBUTTONDOWN As Long = &HA1
     Private Const HTCAPTION As Long = 2
 
     ' ===========================================================================
@@ -248,8 +248,8 @@ Public Class frmTextViewer
         'Making the rich text Box Fit the form
         Dim intLeft As Integer
         Dim intTop As Integer
-        Dim intWidth As Object
-        Dim intHeight As Object
+        Dim intWidth As Integer
+        Dim intHeight As Integer
         Dim rectTemp As Drawing.Rectangle
 
         rectTemp = Me.DisplayRectangle
@@ -259,7 +259,7 @@ Public Class frmTextViewer
         intHeight = rectTemp.Height
 
         ' Subtract the top of the screen if the menu bar is present.
-        ViewerMenuStrip.Visible = IIf(Me.IsMdiChild, False, True)
+        ViewerMenuStrip.Visible = Not Me.IsMdiChild
         ' As an MDI child the form's own menu is hidden, so no height is reserved for it. The
         ' toolbar and the status strip are reserved only while visible.
         If ViewerMenuStrip.Visible Then
@@ -310,7 +310,7 @@ Public Class frmTextViewer
         ' Get the rich textbox.
         Dim rtb As System.Windows.Forms.RichTextBox ' Rich textbox.
         Dim fnt As Font
-        Dim sngFontPercentage As Double
+        Dim dblFontPercentage As Double
         Dim intCaretHeight As Long
         Dim intCaretWidth As Long
 
@@ -326,16 +326,16 @@ Public Class frmTextViewer
         End If
 
         ' Make sure that we show the caret.
-        sngFontPercentage = (fnt.SizeInPoints / BASE_FONT_SIZE)
+        dblFontPercentage = (fnt.SizeInPoints / BASE_FONT_SIZE)
         ' The scale is relative to 10 pt. A 12 pt font gives 1.2, a height of 19 (16 × 1.2 =
         ' 19.2), and in overstrike a width of 10 (8 × 1.2 = 9.6).
-        intCaretHeight = 16 * sngFontPercentage
+        intCaretHeight = 16 * dblFontPercentage
         If m_InsertMode Then
             If blnFirstChange Then
                 intCaretWidth = 1
             End If
         Else
-            intCaretWidth = 8 * sngFontPercentage
+            intCaretWidth = 8 * dblFontPercentage
         End If
 
         ' The flag is cleared so the first-change path runs once after Activated, GotFocus or an

@@ -101,8 +101,8 @@ Module modMisc
                 .MaximizeBox = False
                 .BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
                 .FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-                .Height = 666
-                .Width = 482
+                .Height = CInt(MAP_FORM_HEIGHT)
+                .Width = MAP_FORM_WIDTH
             End With
         Catch excError As Exception
             MsgBox("Error Initialing Map Form (" & MyForm.Name & " InitMapForm)")
@@ -126,9 +126,9 @@ Module modMisc
     ''' back to 0 at midnight.
     ''' </summary>
     Public Sub Sleep(ByVal Seconds As Single)
-        Dim SngTime As Double
-        SngTime = Date.UtcNow.Ticks / TimeSpan.TicksPerSecond + Seconds
-        Do Until Date.UtcNow.Ticks / TimeSpan.TicksPerSecond >= SngTime
+        Dim dblTime As Double
+        dblTime = Date.UtcNow.Ticks / TimeSpan.TicksPerSecond + Seconds
+        Do Until Date.UtcNow.Ticks / TimeSpan.TicksPerSecond >= dblTime
         Loop
     End Sub
     ''' <summary>
@@ -136,17 +136,17 @@ Module modMisc
     ''' missing file gives a message and False.
     ''' </summary>
     Public Function OpenSystemFile(ByVal strFilename As String) As Boolean
-        Dim fTest As Process
+        Dim objProcess As Process
         OpenSystemFile = False
         If My.Computer.FileSystem.FileExists(strFilename) Then
             Try
-                fTest = New Process()
-                With fTest
+                objProcess = New Process()
+                With objProcess
                     .StartInfo.FileName = strFilename
                     .Start()
                 End With
                 ' The started program runs on; only the handle to it is released.
-                fTest.Dispose()
+                objProcess.Dispose()
                 OpenSystemFile = True
             Catch excError As Exception
                 MsgBox("Unable to open " & strFilename)
@@ -174,58 +174,46 @@ Module modMisc
     ''' for TextBox and Form.
     ''' </summary>
     Public Function SenderObjectCheckBoxName(ByVal sender As Object) As String
-        Dim MyCheckBox As CheckBox
-        Dim strName As String
-        MyCheckBox = CType(sender, CheckBox)
-        strName = MyCheckBox.Name
-        Return strName
+        Return CType(sender, CheckBox).Name
     End Function
     Public Function SenderObjectTextBoxName(ByVal sender As Object) As String
-        Dim MyTextBox As TextBox
-        Dim strName As String
-        MyTextBox = CType(sender, TextBox)
-        strName = MyTextBox.Name
-        Return strName
+        Return CType(sender, TextBox).Name
     End Function
     Public Function SenderObjectFormName(ByVal sender As Object) As String
-        Dim MyForm As Form
-        Dim strName As String
-        MyForm = CType(sender, Form)
-        strName = MyForm.Name
-        Return strName
+        Return CType(sender, Form).Name
     End Function
     ''' <summary>
     ''' Angle of the point (dblAdjacent, dblOpposite) in radians. (0,0) gives 0, and the negative x
     ''' axis gives -pi. Example: aTan2(1, -1) = pi - pi/4 ≈ 2.356.
     ''' </summary>
     Public Function aTan2(ByVal dblOpposite As Double, ByVal dblAdjacent As Double) As Double
-        Dim dblHyperbola As Double
+        Dim dblAngle As Double
         aTan2 = 0.0#
         ' Points on the y axis are settled here, so the division below never divides by zero.
         If (dblAdjacent = 0.0#) Then
             If (dblOpposite = 0.0#) Then
                 Exit Function    ' Result %(0)
             ElseIf (dblOpposite > 0) Then
-                aTan2 = 1.570796326794895
+                aTan2 = PIoverTwo
                 Exit Function
             Else
-                aTan2 = -1.570796326794895
+                aTan2 = MinusPIoverTwo
                 Exit Function
             End If
         End If
         ' Finds the first-quadrant angle from the magnitudes, then moves it into the right
         ' quadrant from the signs.
-        dblHyperbola = Math.Atan(Math.Abs(dblOpposite / dblAdjacent))
+        dblAngle = Math.Atan(Math.Abs(dblOpposite / dblAdjacent))
         If (dblOpposite > 0) Then   ' Quad 1 or 2
             If (dblAdjacent < 0) Then
-                dblHyperbola = 3.14159265358979 - dblHyperbola ' Quad 2
+                dblAngle = PI - dblAngle ' Quad 2
             End If
         ElseIf (dblAdjacent > 0) Then
-            dblHyperbola = -dblHyperbola    ' Quad 4
+            dblAngle = -dblAngle    ' Quad 4
         Else   ' dblOpposite <= 0, dblAdjacent <0; quad 3
-            dblHyperbola = -(3.14159265358979 - dblHyperbola)    ' Quad 3
+            dblAngle = -(PI - dblAngle)    ' Quad 3
         End If
-        Return dblHyperbola
+        Return dblAngle
     End Function
     ''' <summary>
     ''' Straight-line distance. Example: (0,0) to (3,4) gives 5.
@@ -234,7 +222,7 @@ Module modMisc
         Dim dblTemp0 As Double, dblTemp1 As Double
         dblTemp0 = dblToX - dblFromX
         dblTemp1 = dblToY - dblFromY
-        Return CDbl(Math.Sqrt(dblTemp0 * dblTemp0 + dblTemp1 * dblTemp1))
+        Return Math.Sqrt(dblTemp0 * dblTemp0 + dblTemp1 * dblTemp1)
     End Function
     ''' <summary>
     ''' Direction of the From-to-To line, measured from the positive x axis. Example: (0,0) to (0,2)

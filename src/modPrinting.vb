@@ -331,11 +331,8 @@ Public Module modPrinting
     End Function
 
     Private Sub RemoveNonASCIICharactersArray(ByRef strArray() As String)
-        Dim strTemp As String
-
         For ctr As Integer = 0 To UBound(strArray)
-            strTemp = RemoveNonASCIICharacters(strArray(ctr))
-            strArray(ctr) = strTemp
+            strArray(ctr) = RemoveNonASCIICharacters(strArray(ctr))
         Next
     End Sub
 
@@ -345,8 +342,7 @@ Public Module modPrinting
     ''' as well. All other texts are expanded once in BeginPrint.
     ''' </summary>
     Private Function UpdateTextOnNewPage(ByVal strText As String) As Boolean
-        Dim blnUpdate As Boolean = (InStr(strText, "&p", CompareMethod.Text) > 0 Or InStr(strText, "&t", CompareMethod.Binary) > 0 Or InStr(strText, "&T", CompareMethod.Binary) > 0)
-        Return blnUpdate
+        Return (InStr(strText, "&p", CompareMethod.Text) > 0 Or InStr(strText, "&t", CompareMethod.Binary) > 0 Or InStr(strText, "&T", CompareMethod.Binary) > 0)
     End Function
 
     Private Sub PrepareHeaderFooterText(ByVal strSource As String, ByRef strArray() As String)
@@ -363,13 +359,13 @@ Public Module modPrinting
 
     Private Sub PrintHeader(ByVal UseGraphics As Drawing.Graphics, ByVal blnPrintPage As Boolean)
         Dim strTextLine As String = ""
-        Dim PrintingPageTotal As Integer = 0
+        Dim intHeaderLines As Integer = 0
         Dim TextSize As New SizeF
 
         ' Line heights are taken at 100 dots per inch, in the hundredths of an inch of the layout,
         ' whatever unit the graphics use.
         TextHeight = PrinterHeaderFont.GetHeight(100)
-        PrintingPageTotal = 0
+        intHeaderLines = 0
         ' This is set before the HeaderInclude exit, so the body still has a start position when
         ' no header is printed.
         yPositionBelowHeader = PageTopMargin
@@ -394,8 +390,8 @@ Public Module modPrinting
             ' The header block is one line taller than its longest column, which leaves a blank
             ' line before the body. Example: 2 left lines, 1 center line and no right lines give 3
             ' line heights.
-            PrintingPageTotal = iMax(intSizeLeft, intSizeCenter, intSizeRight) + 1
-            yPositionBelowHeader = PageTopMargin + (TextHeight * PrintingPageTotal)
+            intHeaderLines = iMax(intSizeLeft, intSizeCenter, intSizeRight) + 1
+            yPositionBelowHeader = PageTopMargin + (TextHeight * intHeaderLines)
 
             If .HeaderDrawLineSeparator Then
                 If blnPrintPage Then UseGraphics.DrawLine(Pen_00p50, PageLeftMargin, yPositionBelowHeader, PageRightMargin, yPositionBelowHeader)
@@ -453,11 +449,11 @@ Public Module modPrinting
 
     Private Sub PrintFooter(ByVal UseGraphics As Drawing.Graphics, ByVal blnPrintPage As Boolean)
         Dim strTextLine As String = ""
-        Dim PrintingPageTotal As Integer = 0
+        Dim intFooterLines As Integer = 0
         Dim TextSize As New SizeF
 
         TextHeight = PrinterFooterFont.GetHeight(100)
-        PrintingPageTotal = 0
+        intFooterLines = 0
         ' Without a footer, the body may run to a quarter line above the bottom margin.
         yPositionAboveFooter = PageBottomMargin - (TextHeight / 4)
 
@@ -478,10 +474,10 @@ Public Module modPrinting
             If Not IsNothing(strArrayFooterCenter) Then intSizeCenter = strArrayFooterCenter.Length
             If Not IsNothing(strArrayFooterRight) Then intSizeRight = strArrayFooterRight.Length
 
-            PrintingPageTotal = iMax(intSizeLeft, intSizeCenter, intSizeRight) + 1
+            intFooterLines = iMax(intSizeLeft, intSizeCenter, intSizeRight) + 1
             ' The footer block reaches up from the bottom margin by its longest column plus one
             ' blank line.
-            Dim MarginAboveFooterLine As Single = PageBottomMargin - (TextHeight * PrintingPageTotal)
+            Dim MarginAboveFooterLine As Single = PageBottomMargin - (TextHeight * intFooterLines)
             yPositionAboveFooter = MarginAboveFooterLine
 
 
@@ -676,7 +672,7 @@ Public Module modPrinting
 
                             PrintingPage += 1
                             PrintingAtCharIndex += 1
-                            blnHasMorePages = IIf(PrintingAtCharIndex >= PrintingToCharIndex, False, True)
+                            blnHasMorePages = (PrintingAtCharIndex < PrintingToCharIndex)
                             Exit Sub
                         Else
                             ' Only the text before the form feed is measured and printed on this
@@ -727,7 +723,7 @@ Public Module modPrinting
                         ' above the footer. PrintingAtCharIndex already points past the part that
                         ' was printed.
                         If yPos + TextHeight > yPositionAboveFooter Then
-                            blnHasMorePages = IIf(PrintingAtCharIndex >= PrintingToCharIndex, False, True)
+                            blnHasMorePages = (PrintingAtCharIndex < PrintingToCharIndex)
                             PrintingPage += 1
                             Exit Sub
                         End If
@@ -738,7 +734,7 @@ Public Module modPrinting
                 End If
                 yPos += TextHeight
             Loop
-            blnHasMorePages = IIf(PrintingAtCharIndex >= PrintingToCharIndex, False, True)
+            blnHasMorePages = (PrintingAtCharIndex < PrintingToCharIndex)
         End With
 
         PrintingPage += 1
