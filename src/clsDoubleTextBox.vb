@@ -97,14 +97,12 @@ Public Class clsDoubleTextBox
         Dim strExpFormat As String
         Dim strSwitchFormat As String
         Dim intNumberExp As Integer
-        Dim strPrintString As String
         '-------------------------------------------------------------------------
         'build the formatted string
         strFormattedNumber = Format(m_dblValue, strPrintFormat)
         If intPrintLength <= 0 Then
             'no length is specified
-            strPrintString = strFormattedNumber
-            Return strPrintString
+            Return strFormattedNumber
         End If
         'see if the number exceeds the print length
         If strFormattedNumber.Length > intPrintLength Then
@@ -121,8 +119,7 @@ Public Class clsDoubleTextBox
             Else
                 'don't know what to do with a 'value' that cannot be
                 'displayed in less than 9 characters
-                strPrintString = strFormattedNumber
-                Return strPrintString
+                Return strFormattedNumber
             End If
         End If
         'justify the string
@@ -318,7 +315,7 @@ Public Class clsDoubleTextBox
                 m_blnCheckLowerLimit = False
             End If
             ' The minus sign is a valid key only where negative values are allowed.
-            m_strValidCharacters = CStr("0123456789." & IIf(dblLimit <= 0, "-", ""))
+            m_strValidCharacters = "0123456789." & IIf(dblLimit <= 0, "-", "")
 
         End Set
     End Property
@@ -432,14 +429,14 @@ Public Class clsDoubleTextBox
         'if it's a valid key
         '-------------------------------------------------------------------------
 
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             ' Backspace is not in m_strValidCharacters, so it has to pass before the filter or
             ' deleting would be blocked.
             Exit Sub
         End If
 
         'handles the escape character
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = Keys.Escape Then
             m_objTextBox.Text = m_strLastEntry
             e.Handled = True
             'handles special keys

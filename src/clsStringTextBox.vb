@@ -131,31 +131,27 @@ Public Class clsStringTextBox
         '               = 1  "right"
         Dim strLeftPad As String
         Dim strRightPad As String
-        Dim intLength As Integer
-        Dim intJust As Integer
 
-        intLength = intPrintLength
         ' A text already at or beyond the width comes back unchanged and is never cut.
-        If intLength <= 0 Or m_strText.Length >= intLength Then
+        If intPrintLength <= 0 Or m_strText.Length >= intPrintLength Then
             PrintString = m_strText
             Exit Function
         End If
 
-        intJust = intJustification
-        If intJust < 0 Then
+        If intJustification < 0 Then
             'left:
             strLeftPad = ""
-            strRightPad = Space(intLength - m_strText.Length)
-        ElseIf intJust = 0 Then
+            strRightPad = Space(intPrintLength - m_strText.Length)
+        ElseIf intJustification = 0 Then
             'center:
-            strLeftPad = Space(CInt((intLength - m_strText.Length) / 2))
+            strLeftPad = Space(CInt((intPrintLength - m_strText.Length) / 2))
             ' The right pad takes whatever the left pad leaves. For "abc" in 8 columns, CInt(2.5)
             ' rounds to even and gives 2 spaces left and 3 right; in 10 columns, CInt(3.5) gives 4
             ' left and 3 right.
-            strRightPad = Space(intLength - (strLeftPad.Length + m_strText.Length))
+            strRightPad = Space(intPrintLength - (strLeftPad.Length + m_strText.Length))
         Else
             'right:
-            strLeftPad = Space(intLength - m_strText.Length)
+            strLeftPad = Space(intPrintLength - m_strText.Length)
             strRightPad = ""
         End If
         PrintString = strLeftPad + m_strText + strRightPad
@@ -242,7 +238,7 @@ Public Class clsStringTextBox
         End If
         ' When the key is missing, the current value serves as the default, so the value is kept.
         ' It is still written back through Value, which updates the box and raises ValueChanged.
-        strDefaultValue = CStr(IIf(IsNothing(strDefaultValue), m_strText, strDefaultValue))
+        strDefaultValue = IIf(IsNothing(strDefaultValue), m_strText, strDefaultValue)
         Value = GetSetting(strApplication, strSection, strKey, strDefaultValue)
         GetValueFromRegistry = Value
     End Function

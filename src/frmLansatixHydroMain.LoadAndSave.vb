@@ -229,9 +229,6 @@ Partial Public Class frmLansatixHydroMain
         ' starts the program with no remembered inputs. Each section and key name here must match
         ' its partner in SaveValues, apart from case, or that value is lost between sessions.
         Dim ProgramSettingName As String = My.Application.Info.ProductName
-        Dim strTempValue As String
-
-        strTempValue = (GetSetting(ProgramSettingName, "General", "ProgramVersion", "0.0.0"))
 
         ProjectNumber.GetValueFromRegistry("", "General", "ProjectNumber", Nothing)
         County.GetValueFromRegistry("", "General", "County", Nothing)

@@ -333,7 +333,7 @@ Public Class frmWinHydroChart
         Dim DD() As Double = {1.0R, 2.0R, 3.0R, 4.0R, 5.0R, 6.0R, 8.0R}
         Dim N As Double = 0.001
         Dim i As Integer
-        Dim TryAgain As Boolean = False
+        Dim blnFound As Boolean = False
 
         GetScaleIncrement = 0.0R
 
@@ -344,12 +344,12 @@ Public Class frmWinHydroChart
                 ' power of ten.
                 If vMin + (N * DD(i) * vIncr) >= vMax Then
                     GetScaleIncrement = N * DD(i)
-                    TryAgain = True
+                    blnFound = True
                     Exit For
                 End If
             Next
             N = N * 10.0
-        Loop Until TryAgain = True
+        Loop Until blnFound = True
 
     End Function
 
@@ -394,13 +394,12 @@ Public Class frmWinHydroChart
                     "Windows Metafile (*.wmf)|*.wmf"
             If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim strDrawFileName As String = .FileName
-                Dim strDefaultExt As String = SFD.DefaultExt
-                Dim FILE_NAME As FileInfo = My.Computer.FileSystem.GetFileInfo(strDrawFileName)
+                Dim fi As FileInfo = My.Computer.FileSystem.GetFileInfo(strDrawFileName)
                 ' The folder is remembered so that the next save opens there.
-                RalroLorMain.ImageDirectory = FILE_NAME.DirectoryName
+                RalroLorMain.ImageDirectory = fi.DirectoryName
                 ' The format comes from the typed extension, not the chosen filter. An extension
                 ' outside this list, such as ".jpeg", writes no file.
-                Select Case UCase(FILE_NAME.Extension)
+                Select Case UCase(fi.Extension)
                     Case ".BMP"
                         MyChart.SaveImage(strDrawFileName, System.Drawing.Imaging.ImageFormat.Bmp)
                     Case ".EMF"
