@@ -25,10 +25,10 @@ Public Class clsCoordinateTransformation
     ''' <summary>
     ''' The design window is 141.38 - 6.38 = 135 wide and 189.7456 - 1.7456 = 188 high.
     ''' </summary>
-    Private m_dblDgnLeftX As Double = 6.38
-    Private m_dblDgnRightX As Double = 141.38
-    Private m_dblDgnTopY As Double = 189.7456
-    Private m_dblDgnBottomY As Double = 1.7456
+    Private m_dblDgnLeftX As Double = DESIGNFILE_MAP_LEFT_X
+    Private m_dblDgnRightX As Double = DESIGNFILE_MAP_RIGHT_X
+    Private m_dblDgnTopY As Double = DESIGNFILE_MAP_UPPER_Y
+    Private m_dblDgnBottomY As Double = DESIGNFILE_MAP_LOWER_Y
     '=========================================================================
     Public Sub New(Optional ByVal objForm As System.Windows.Forms.Form = Nothing)
         '=========================================================================

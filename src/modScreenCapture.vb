@@ -29,25 +29,23 @@ Module modScreenCapture
     ''' </summary>
     Public Function GetScreenRectangleImage(Optional ByVal intSourceX As Integer = 0, Optional ByVal intSourceY As Integer = 0, _
                                        Optional ByVal intSourceWidth As Integer = 0, Optional ByVal intSourceHeight As Integer = 0) As Bitmap
-        Dim intX As Integer = intSourceX
-        Dim intY As Integer = intSourceY
         Dim intW As Integer = CInt(IIf(intSourceWidth = 0, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width, intSourceWidth))
         Dim intH As Integer = CInt(IIf(intSourceHeight = 0, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height, intSourceHeight))
 
         ' Clips to the primary screen. Example: width 1920, X 1800, W 300 gives W 120.
-        If intX + intW > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Then
-            intW = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - intX
+        If intSourceX + intW > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Then
+            intW = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - intSourceX
         End If
 
-        If intY + intH > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Then
-            intH = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - intY
+        If intSourceY + intH > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Then
+            intH = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - intSourceY
         End If
 
 
         Dim hSDC As IntPtr
         Dim hDDC As IntPtr
         Dim hOldBmp As IntPtr
-        Dim res2 As Integer
+        Dim intResult As Integer
 
         ' The bitmap is selected into the memory DC for the copy, then the old object is put back
         ' before the DCs are deleted.
@@ -55,10 +53,10 @@ Module modScreenCapture
         hSDC = CreateCompatibleDC(hDDC)
         Dim hBmp As IntPtr = CreateCompatibleBitmap(hDDC, intW, intH)
         hOldBmp = SelectObject(hSDC, hBmp)
-        res2 = BitBlt(hSDC, 0, 0, intW, intH, hDDC, intX, intY, SRCCOPY)
+        intResult = BitBlt(hSDC, 0, 0, intW, intH, hDDC, intSourceX, intSourceY, SRCCOPY)
         hBmp = SelectObject(hSDC, hOldBmp)
-        res2 = DeleteDC(hDDC)
-        res2 = DeleteDC(hSDC)
+        intResult = DeleteDC(hDDC)
+        intResult = DeleteDC(hSDC)
         ' FromHbitmap builds a managed Bitmap of its own, so the GDI bitmap is released right
         ' after.
         Dim bmp As Bitmap = Bitmap.FromHbitmap(hBmp)
