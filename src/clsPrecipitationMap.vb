@@ -104,7 +104,6 @@ Public Class clsPrecipitationMap
     End Sub
 
     Public Function GetIntensity(ByVal dblFormX As Double, ByVal dblFormY As Double, Optional ByVal blnIsFormCoordinates As Boolean = True) As Double
-        Dim savAngle As New clsAngle(0)
         Dim dblRealDistance As Double
         Dim dblLastNormInterp As Double
         Dim dblLastNorm As Double

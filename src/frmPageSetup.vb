@@ -49,13 +49,12 @@ Public Class frmPageSetup
     Private Sub Margin_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMarginTop.LostFocus, txtMarginRight.LostFocus, txtMarginBottom.LostFocus, txtMarginLeft.LostFocus
 
         Dim number As Double
-        Dim result As Boolean
         Dim txtbx As TextBox
         txtbx = sender
         ' If parsing fails, number stays 0, so text that is not a number becomes "0.000". Negative
         ' values are clamped to 0, for example "-2" becomes "0.000" and "1.5" becomes "1.500".
         ' Both the parse and the format use the current culture.
-        result = Double.TryParse(txtbx.Text, number)
+        Double.TryParse(txtbx.Text, number)
         If number < 0 Then
             number = 0
         End If
