@@ -101,6 +101,7 @@ Public Class PrintingTests
     Public Sub LastLineWithoutLineBreakIsPrinted()
         ' The page break ends page 1; the one-character last line, with no line break after it, is
         ' all of page 2.
+        GlobalPageSetup.IgnorePageBreaks = False
         Assert.Equal(2, PrintedPages("Line 1" & vbCrLf & vbFormFeed & "X"))
         ' So does a page break inside a line.
         Assert.Equal(2, PrintedPages("Line 1" & vbFormFeed & "X"))
